@@ -16,7 +16,7 @@ Partial Public Class frmMain
 #End Region
 
 #Region "Einstellungen"
-    Private Sub CopyColorToSameColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CopyColorToSameColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyColorToSameColor.Click
         ' Any runtime error jumps to the cleanup block rather than reaching the user as an
         ' exception.
         On Error GoTo hell
@@ -85,7 +85,7 @@ hell:
         app.ActiveWindow.Refresh()
     End Sub
 
-    Private Sub RecolorSameColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RecolorSameColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RecolorSameColor.Click
         Dialog.Show()
         ' The dialog is shown first and then placed under the button: form left + button left +
         ' container left, and form top + button bottom + 26.
@@ -96,7 +96,7 @@ hell:
 
     End Sub
 
-    Private Sub SelectSameColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SelectSameColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectSameColor.Click
         On Error GoTo hell
         If app.ActiveShape Is Nothing Then
             MsgBox(l.Language.GetString("msgGeneric_SelectObject"), MsgBoxStyle.Exclamation)
@@ -160,7 +160,7 @@ hell:
         app.ActiveWindow.Refresh()
     End Sub
 
-    Private Sub SelectSameName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SelectSameName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectSameName.Click
         If app.ActiveShape Is Nothing Then
             MsgBox(l.Language.GetString("msgGeneric_SelectObject"), MsgBoxStyle.Exclamation)
             GoTo hell
@@ -214,7 +214,7 @@ hell:
         app.ActiveWindow.Refresh()
     End Sub
 
-    Private Sub SelectSameSize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SelectSameSize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectSameSize.Click
         If app.ActiveShape Is Nothing Then
             MsgBox(l.Language.GetString("msgGeneric_SelectObject"), MsgBoxStyle.Exclamation)
             GoTo hell
@@ -276,7 +276,7 @@ hell:
         app.ActiveWindow.Refresh()
     End Sub
 
-    Private Sub ButtonApplyToAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonApplyToAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonApplyToAll.Click
         Try
             app.ActiveDocument.Unit = cdrUnit.cdrMillimeter
             ' Converts the diameter from millimeters to defaultUnit before storing it, and saves
@@ -288,7 +288,7 @@ hell:
         End Try
     End Sub
 
-    Private Sub ButtonApplySizeToAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonApplySizeToAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonApplySizeToAll.Click
         Try
             app.ActiveDocument.Unit = cdrUnit.cdrMillimeter
             xmlDoc.DocumentElement.Item(c.sSabelHeight).InnerText = addDotToString(app.ActiveDocument.ToUnits(CDbl(NumericSabelHeight.Value), defaultUnit))
@@ -300,7 +300,7 @@ hell:
         End Try
     End Sub
 
-    Private Sub buttonApplySizeToAllLED_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub buttonApplySizeToAllLED_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonApplySizeToAllLED.Click
         Try
             app.ActiveDocument.Unit = cdrUnit.cdrMillimeter
             ' The LED sizes are written to the same keys as the Sabel sizes, so the button pressed

@@ -10,7 +10,7 @@ Partial Public Class frmMain
     Private prog As ProgressBar
     Dim width_factor As Int16
 #Region "diverses Procs"
-    Private Sub saveSettings(sender As Object, e As EventArgs)
+    Private Sub saveSettings(sender As Object, e As EventArgs) Handles btnSaveSettings.Click
         Try
             ' ToUnits converts from InputUnit into the document unit, so the unit is set to
             ' millimetres first and the settings file always holds millimetres.
@@ -26,7 +26,7 @@ Partial Public Class frmMain
         End Try
 
     End Sub
-    Private Sub ManualLayoutToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ManualLayoutToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ManualLayoutToolStripMenuItem.Click
         pnlAutoLayout.Visible = False
         pnlManualLayout.Visible = True
         pnlLaserRow.Visible = False
@@ -40,7 +40,7 @@ Partial Public Class frmMain
     End Sub
 #End Region
 #Region "BinMatr generieren von aktivem Objekt"
-    Private Sub ActiveObj2BinMatr(sender As Object, e As EventArgs)
+    Private Sub ActiveObj2BinMatr(sender As Object, e As EventArgs) Handles btnActiveObj2BinMatr.Click
         If CorelApp.ActiveShape Is Nothing Then
 
             MsgBox("Kein Objekt ausgewählt.", MsgBoxStyle.Exclamation)
@@ -57,7 +57,7 @@ Partial Public Class frmMain
     End Sub
 #End Region
 #Region "BinMatr Formatierer"
-    Private Sub toolStripButton5_Click(sender As Object, e As EventArgs)
+    Private Sub toolStripButton5_Click(sender As Object, e As EventArgs) Handles toolStripButton5.Click
 
         On Error GoTo bye
         If CorelApp.ActiveShape Is Nothing Then
@@ -83,7 +83,7 @@ bye:
 
 
     End Sub
-    Private Sub ToolStripButton4_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton4_Click(sender As Object, e As EventArgs) Handles ToolStripButton4.Click
 
         On Error GoTo bye
         If CorelApp.ActiveShape Is Nothing Then
@@ -111,7 +111,7 @@ bye:
     End Sub
 #End Region
 #Region "ReplaceWithActiveShape"
-    Private Sub ReplaceWithActiveShape(sender As Object, e As EventArgs)
+    Private Sub ReplaceWithActiveShape(sender As Object, e As EventArgs) Handles btnReplaceWithActiveShape.Click
         Dim x, y As Double
         On Error GoTo bye
         If CorelApp.ActiveShape Is Nothing Then
@@ -183,7 +183,7 @@ bye:
 
 #Region "Diverse Subs"
 
-    Private Sub btn_RightStrip_Click(sender As Object, e As EventArgs)
+    Private Sub btn_RightStrip_Click(sender As Object, e As EventArgs) Handles btnMinimize.Click
         ' Only the two exact widths toggle, and any other width leaves the form as it is. For
         ' example, with width_factor 2 the form switches between 808 and 378.
         If Me.Width = 404 * width_factor Then
@@ -195,7 +195,7 @@ bye:
         End If
     End Sub
 #Region "Raster Program Break"
-    Private Sub UseLayout_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub UseLayout_CheckedChanged(sender As Object, e As EventArgs) Handles UseLayout.CheckedChanged
         ' Layout mode and scanned coordinates exclude each other, and choosing layout also clears
         ' the raster option.
         If UseLayout.Checked Then
@@ -215,7 +215,7 @@ bye:
     End Sub
 #End Region
 #Region "Activate"
-    Private Sub Activate_Click(sender As Object, e As EventArgs)
+    Private Sub Activate_Click(sender As Object, e As EventArgs) Handles btnActivate.Click
         If Not isSDKAbl Then
             My.Forms.frmActivate.ShowDialog()
         Else
@@ -230,7 +230,7 @@ bye:
 #End Region
 
 #Region "convertToEllipse"
-    Private Sub convertToEllipse(sender As Object, e As EventArgs)
+    Private Sub convertToEllipse(sender As Object, e As EventArgs) Handles btnConvertToEllipse.Click
         Dim oEllips As Shape
         Dim oCont As ShapeRange
         Dim x, y, sz, sz1 As Double

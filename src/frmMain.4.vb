@@ -15,11 +15,11 @@ Partial Public Class frmMain
     Dim X As Integer
     Dim Y As Integer
 
-    Private Sub txt_X_Enter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt_X_Enter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_X.KeyPress
         CheckInputNumber(txt_X, e)
     End Sub
 
-    Private Sub txt_Y_Enter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txt_Y_Enter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_Y.KeyPress
         CheckInputNumber(txt_Y, e)
     End Sub
 
@@ -58,12 +58,12 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub pnlCategory_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub pnlCategory_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles pnlCategory.MouseDown
         Me.X = MousePosition.X - Location.X
         Me.Y = MousePosition.Y - Location.Y
     End Sub
 
-    Private Sub pnlCategory_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
+    Private Sub pnlCategory_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles pnlCategory.MouseMove
         If e.Button = MouseButtons.Left Then
             MousePoint = MousePosition
             MousePoint.X = MousePoint.X - X
@@ -133,7 +133,7 @@ Err_Routine:
         Exit Sub
     End Sub
 
-    Private Sub cmbFirstLetter_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs)
+    Private Sub cmbFirstLetter_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles cmbFirstLetter.DrawItem
         ' If an item has no matching image in ImageList1, the failing line is skipped and drawing
         ' goes on.
         On Error Resume Next
@@ -147,7 +147,7 @@ Err_Routine:
         End If
     End Sub
 
-    Private Sub cmbFirstLetter_MeasureItem(ByVal sender As Object, ByVal e As System.Windows.Forms.MeasureItemEventArgs)
+    Private Sub cmbFirstLetter_MeasureItem(ByVal sender As Object, ByVal e As System.Windows.Forms.MeasureItemEventArgs) Handles cmbFirstLetter.MeasureItem
         On Error Resume Next
         e.ItemHeight = ImageList1.ImageSize.Height
         e.ItemWidth = ImageList1.ImageSize.Width
@@ -243,10 +243,10 @@ Err_Routine:
             ' If the XML has no categories, this throws. The Catch shows the message and every
             ' step below is skipped, so those fields keep their designer values.
             cmbCustomCat.SelectedIndex = 0
-            Label14.Items.Clear()
-            Label14.Items.Add(LoadResString(1016471658))
-            Label14.Items.Add(LoadResString(1016471620))
-            Label14.SelectedIndex = 0
+            cmbInputMode.Items.Clear()
+            cmbInputMode.Items.Add(LoadResString(1016471658))
+            cmbInputMode.Items.Add(LoadResString(1016471620))
+            cmbInputMode.SelectedIndex = 0
             cmbFontFamily.Items.Clear()
             cmbFontFamily.Items.Add(LoadResString(1016471644))
             cmbFontFamily.Items.Add(LoadResString(1016471592))
@@ -292,20 +292,20 @@ Err_Routine:
         End Try
     End Sub
 
-    Private Sub Label14_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbInputMode_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbInputMode.SelectedValueChanged
         ' Index 0 shows the numeric panel and index 1 shows Panel1. Any other index leaves both as
         ' they are.
-        If Label14.SelectedIndex = 0 Then
+        If cmbInputMode.SelectedIndex = 0 Then
             PnlNumeric.Visible = True
             Panel1.Visible = False
         End If
-        If Label14.SelectedIndex = 1 Then
+        If cmbInputMode.SelectedIndex = 1 Then
             Panel1.Visible = True
             PnlNumeric.Visible = False
         End If
     End Sub
 
-    Private Sub chkAutoMaintain_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkAutoMaintain_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAutoMaintain.CheckedChanged
         If chkAutoMaintain.Checked Then
             cmbFontFamily.Enabled = False
             chkBold.Enabled = False
@@ -317,7 +317,7 @@ Err_Routine:
         End If
     End Sub
 
-    Private Sub chkSizeAutoMaintain_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkSizeAutoMaintain_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkSizeAutoMaintain.CheckedChanged
         ' The value is copied only at the moment of checking. Later changes to nmdLToXSize are not
         ' followed here.
         If chkSizeAutoMaintain.Checked Then
@@ -328,13 +328,13 @@ Err_Routine:
         End If
     End Sub
 
-    Private Sub chkSizeAutoMaintain_CheckedChanged_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkSizeAutoMaintain_CheckedChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkSizeAutoMaintain.CheckedChanged
         If chkSizeAutoMaintain.Checked Then
             nmd0ToXSize.Value = nmdLToXSize.Value
         End If
     End Sub
 
-    Private Sub chkXFSAutoMaintain_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkXFSAutoMaintain_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkXFSAutoMaintain.CheckedChanged
         ' The value is copied once from nmdEToXSize when the box is checked. It is not kept in
         ' step afterwards.
         If chkXFSAutoMaintain.Checked Then
@@ -345,13 +345,13 @@ Err_Routine:
         End If
     End Sub
 
-    Private Sub chkXFSAutoMaintain_click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkXFSAutoMaintain_click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkXFSAutoMaintain.Click
         If chkXFSAutoMaintain.Checked Then
             nmdSTpToXSize.Value = nmdEToXSize.Value
         End If
     End Sub
 
-    Private Sub btnChargeOnStList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnChargeOnStList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStandartStart.Click
         pnlChargeOnStList.Visible = True
         pnlConnectToDataBase.Visible = False
         pnlPriceList.Visible = False
@@ -363,7 +363,7 @@ Err_Routine:
         btnPrint.Enabled = True
     End Sub
 
-    Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         frmPrint.Show()
         Dim btnprintLeft As Long
         Dim ThisFormLeft As Long
@@ -382,7 +382,7 @@ Err_Routine:
         frmPrint.Top = ThisFormTop + btnprintTop + 26
     End Sub
 
-    Private Sub btnPriceList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPriceList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPriceList.Click
         pnlChargeOnStList.Visible = False
         pnlConnectToDataBase.Visible = False
         pnlPriceList.Visible = True
@@ -394,7 +394,7 @@ Err_Routine:
         btnPrint.Enabled = True
     End Sub
 
-    Private Sub btnUploadData_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnUploadData_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnUploadData.Click
         pnlChargeOnStList.Visible = False
         pnlConnectToDataBase.Visible = False
         pnlPriceList.Visible = False
@@ -406,7 +406,7 @@ Err_Routine:
         btnPrint.Enabled = True
     End Sub
 
-    Private Sub cmbCustomCat_SelectedValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub cmbCustomCat_SelectedValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cmbCustomCat.SelectedValueChanged
         Try
             Dim SignNodeList As String
             Dim node As String
@@ -463,7 +463,7 @@ Err_Routine:
         End Try
     End Sub
 
-    Private Sub cmbCategoryColor_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbCategoryColor_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbFirstLetter.SelectedValueChanged
         ' The colour follows the index of cmbFirstLetter, in the same order as its seven items.
         If cmbFirstLetter.SelectedIndex = 0 Then
             pnlCategory.BackColor = Color.Red
@@ -488,7 +488,7 @@ Err_Routine:
         End If
     End Sub
 
-    Private Sub cmbCustomSize_SelectedValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub cmbCustomSize_SelectedValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cmbCustomSize.SelectedValueChanged
         Try
             Dim SignNodeSizeYList As String
             Dim SignNodeSizeXList As String
@@ -515,7 +515,7 @@ Err_Routine:
         End Try
     End Sub
 
-    Private Sub btnSetFont_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnSetFont_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSetFont.Click
         ' ShowDialog blocks until ConfigureForm closes.
         ConfigureForm.ShowDialog()
         ' Setting the My.Forms default instance to Nothing makes the next use of frmEdit create a

@@ -4,10 +4,10 @@ Partial Public Class frmMain
     Inherits Form
 
     ''' <summary>
-    ''' Because this handles MouseMove, every mouse movement over the form runs it and draws a new
-    ''' module in the active layer. Nothing earlier is removed.
+    ''' Runs when btnDrawLedShape is clicked and draws one new module in the active layer. Nothing
+    ''' earlier is removed.
     ''' </summary>
-    Private Sub DrawLedShape() Handles Me.MouseMove
+    Private Sub DrawLedShape() Handles btnDrawLedShape.Click
 
         ' All sizes typed in t15 and passed to CreateEllipse2 and CreateRectangle2 are read in
         ' this unit, so the unit is set before any shape is made.

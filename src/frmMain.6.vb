@@ -23,7 +23,7 @@ Partial Public Class frmMain
     ''' evenly spaced horizontal lines, and places copies of the cutter or sanding shape along each
     ''' crossing.
     ''' </summary>
-    Private Sub cmdAddCutLine_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmdAddCutLine_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdAddCutLine.Click
         If cdrApplication.ActiveShape Is Nothing Then
             MsgBox("No shape selected.", MsgBoxStyle.Exclamation)
         ElseIf cdrApplication.ActiveShape.Type = cdrShapeType.cdrGroupShape Then
@@ -407,7 +407,7 @@ cleanup:
 
     End Sub
 
-    Private Sub cmdUndo_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmdUndo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdUndo.Click
         ' Failures go to cleanup, so Optimization is always switched back off.
         On Error GoTo cleanup
         cdrApplication.Optimization = True

@@ -11,7 +11,7 @@ Partial Public Class frmMain
 #Region "Form controls"
 
 #Region "Run"
-    Private Sub cdrButtonRun_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cdrButtonRun_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cdrButtonRun.Click
         Dim W As Double, H As Double
         Dim lx As Double, ly As Double
         Dim Xcenter As Double, YCenter As Double
@@ -313,7 +313,7 @@ sortie:
 
 
 #Region "Undo"
-    Private Sub cdrButtonUndo_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cdrButtonUndo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cdrButtonUndo.Click
 
         On Error GoTo sortie
         cdrApp.Optimization = True

@@ -7,7 +7,7 @@ Partial Public Class frmMain
     Dim ks As Form
     Dim kt As ProgressBar
 
-    Private Sub DoneButtonv12_Click(sender As Object, e As EventArgs)
+    Private Sub DoneButtonv12_Click(sender As Object, e As EventArgs) Handles DoneButtonv12.Click
         ' Any runtime error jumps to the cleanup, which resets the application state.
         On Error GoTo L1
 
@@ -395,7 +395,7 @@ L1:
 
     End Sub
 
-    Private Sub undoButtonv12_Click(sender As Object, e As EventArgs)
+    Private Sub undoButtonv12_Click(sender As Object, e As EventArgs) Handles undoButtonv12.Click
         ' Any error still resets Optimization and refreshes the windows.
         On Error GoTo L0
 

@@ -6,7 +6,7 @@ Partial Public Class frmMain
     Dim blnIsClosed As Boolean
     Dim frmWait As Windows.Forms.Form
 
-    Private Sub cmdHalfTone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdHalfTone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHalfTone.Click
 
         If CorelDRAW.ActiveShape Is Nothing Then
             MsgBox("Please select an object before running square loop.", MsgBoxStyle.Exclamation)
@@ -263,7 +263,7 @@ CleanUp:
         CorelDRAW.Application.Refresh()
     End Sub
 
-    Private Sub CmdUndo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LEDTrace_CmdUndo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LEDTrace_CmdUndo.Click
 
         On Error GoTo EndOnError
         CorelDRAW.Optimization = True
@@ -394,7 +394,7 @@ EndOnError:
 
     End Sub
 
-    Private Sub LEDTrace_Wait_am_Mitte(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LEDTrace_Wait_am_Mitte(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LEDTrace_btn_Wait_am_Mitte.Click
 
         If CorelDRAW.ActiveShape Is Nothing Then
             MsgBox("Please select a object before running this process", MsgBoxStyle.Exclamation)
@@ -428,7 +428,7 @@ EndOnError:
 
     End Sub
 
-    Private Sub LEDTrace_Info_after_Clic(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LEDTrace_Info_after_Clic(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LEDTrace_lb_close.Click
         LEDTrace_gb_krumme_Aktion.Show()
         Dim lw As Long
         lw = Me.Left
@@ -448,7 +448,7 @@ EndOnError:
 
     End Sub
 
-    Private Sub LEDTracefrmMain_About_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LEDTracefrmMain_About_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LEDTracefrmMain_About.Click
 
         My.Forms.About.ShowDialog()
         ' Clearing the default instance disposes it, so the next ShowDialog opens a fresh form.
