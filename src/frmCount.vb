@@ -152,28 +152,28 @@ errorh:
     ''' <summary>
     ''' A name not listed here returns Color.Empty, so the swatch shows no colour.
     ''' </summary>
-    Function findcol(ByVal col2 As String) As Color
+    Function findcol(ByVal col2 As String) As System.Drawing.Color
 
         If col2 = "RED" Then
-            findcol = Color.Red
+            findcol = System.Drawing.Color.Red
         End If
         If col2 = "GREEN" Then
-            findcol = Color.Green
+            findcol = System.Drawing.Color.Green
         End If
         If col2 = "BLUE" Then
-            findcol = Color.Blue
+            findcol = System.Drawing.Color.Blue
         End If
         If col2 = "YELLOW" Then
-            findcol = Color.Yellow
+            findcol = System.Drawing.Color.Yellow
         End If
         If col2 = "ORANGE" Then
-            findcol = Color.Orange
+            findcol = System.Drawing.Color.Orange
         End If
         If col2 = "VIOLET" Then
-            findcol = Color.Violet
+            findcol = System.Drawing.Color.Violet
         End If
         If col2 = "WHITE" Then
-            findcol = Color.White
+            findcol = System.Drawing.Color.White
         End If
 
     End Function

@@ -306,4 +306,9 @@ ByeBye:
 
     End Sub
 #End Region
+    'PLACEHOLDER until its issue writes it
+    Private Sub PrepareReplace()
+        Throw New NotImplementedException()
+    End Sub
+
 End Class

@@ -356,7 +356,7 @@ Err_Routine:
         pnlConnectToDataBase.Visible = False
         pnlPriceList.Visible = False
         pnlUploadData.Visible = False
-        btnStandartStart.BackColor = Color.LightYellow
+        btnStandartStart.BackColor = System.Drawing.Color.LightYellow
         btnConnectToDataBase.BackColor = SystemColors.Control
         btnPriceList.BackColor = SystemColors.Control
         btnUploadData.BackColor = SystemColors.Control
@@ -387,7 +387,7 @@ Err_Routine:
         pnlConnectToDataBase.Visible = False
         pnlPriceList.Visible = True
         pnlUploadData.Visible = False
-        btnPriceList.BackColor = Color.LightYellow
+        btnPriceList.BackColor = System.Drawing.Color.LightYellow
         btnStandartStart.BackColor = SystemColors.Control
         btnConnectToDataBase.BackColor = SystemColors.Control
         btnUploadData.BackColor = SystemColors.Control
@@ -399,7 +399,7 @@ Err_Routine:
         pnlConnectToDataBase.Visible = False
         pnlPriceList.Visible = False
         pnlUploadData.Visible = True
-        btnUploadData.BackColor = Color.LightYellow
+        btnUploadData.BackColor = System.Drawing.Color.LightYellow
         btnStandartStart.BackColor = SystemColors.Control
         btnConnectToDataBase.BackColor = SystemColors.Control
         btnPriceList.BackColor = SystemColors.Control
@@ -466,25 +466,25 @@ Err_Routine:
     Private Sub cmbCategoryColor_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbFirstLetter.SelectedValueChanged
         ' The colour follows the index of cmbFirstLetter, in the same order as its seven items.
         If cmbFirstLetter.SelectedIndex = 0 Then
-            pnlCategory.BackColor = Color.Red
+            pnlCategory.BackColor = System.Drawing.Color.Red
         End If
         If cmbFirstLetter.SelectedIndex = 1 Then
-            pnlCategory.BackColor = Color.Orange
+            pnlCategory.BackColor = System.Drawing.Color.Orange
         End If
         If cmbFirstLetter.SelectedIndex = 2 Then
-            pnlCategory.BackColor = Color.Green
+            pnlCategory.BackColor = System.Drawing.Color.Green
         End If
         If cmbFirstLetter.SelectedIndex = 3 Then
-            pnlCategory.BackColor = Color.Blue
+            pnlCategory.BackColor = System.Drawing.Color.Blue
         End If
         If cmbFirstLetter.SelectedIndex = 4 Then
-            pnlCategory.BackColor = Color.Yellow
+            pnlCategory.BackColor = System.Drawing.Color.Yellow
         End If
         If cmbFirstLetter.SelectedIndex = 5 Then
-            pnlCategory.BackColor = Color.Violet
+            pnlCategory.BackColor = System.Drawing.Color.Violet
         End If
         If cmbFirstLetter.SelectedIndex = 6 Then
-            pnlCategory.BackColor = Color.White
+            pnlCategory.BackColor = System.Drawing.Color.White
         End If
     End Sub
 

@@ -51,7 +51,7 @@ Partial Public Class frmMain
             Dim re As Single
             ' This converts ledSize from millimetres into the document unit, so re is the LED dot
             ' diameter.
-            re = (Globals.CorelApp.ActiveDocument.ToUnits(ledSize, CorelDRAW.cdrUnit.cdrMillimeter))            '--| пиксели
+            re = (Globals.CorelApp.ActiveDocument.ToUnits(ledSize, Corel.Interop.CorelDRAW.cdrUnit.cdrMillimeter))            '--| пиксели
             Dim mx, mxp As CorelDRAW.Shape
             mx = Globals.CorelApp.ActiveLayer.CreateEllipse2(0, 0, rr / 2, 0, , , 0)
             mx.Fill.UniformColor.RGBAssign(255, 255, 255)
@@ -63,11 +63,11 @@ Partial Public Class frmMain
             ma = Globals.CorelApp.ActiveShape.Duplicate(0, 0)
             ' The reference point is set to centre so the shrunken copy stays concentric. It is
             ' set back to bottom-left right after.
-            Globals.CorelApp.ActiveDocument.ReferencePoint = CorelDRAW.cdrReferencePoint.cdrCenter
+            Globals.CorelApp.ActiveDocument.ReferencePoint = Corel.Interop.CorelDRAW.cdrReferencePoint.cdrCenter
             ' The copy's diameter is rr / 2.4. For example, rr = 12 gives a guide ring 5 across
             ' inside the 12-wide pixel.
             ma.SetSize(rr / 2 / 1.2, rr / 2 / 1.2)
-            Globals.CorelApp.ActiveDocument.ReferencePoint = CorelDRAW.cdrReferencePoint.cdrBottomLeft
+            Globals.CorelApp.ActiveDocument.ReferencePoint = Corel.Interop.CorelDRAW.cdrReferencePoint.cdrBottomLeft
             ma.ConvertToCurves()
             ' The red dot sits on the first node of the guide ring, which puts it on that ring.
             mu = Globals.CorelApp.ActiveLayer.CreateEllipse2((ma.Curve.Nodes.All.FirstNode.PositionX), (ma.Curve.Nodes.All.FirstNode.PositionY), re / 2)
@@ -118,7 +118,7 @@ Partial Public Class frmMain
             rс.Fill.UniformColor.RGBAssign(&HFF, &HFF, &HFF)
             rс.Outline.Color.RGBAssign(&HB2, &HB2, &HB2)
             rс.ConvertToCurves()
-            rba = (Globals.CorelApp.ActiveDocument.ToUnits(ledSize, CorelDRAW.cdrUnit.cdrMillimeter))    'mmToPixels:
+            rba = (Globals.CorelApp.ActiveDocument.ToUnits(ledSize, Corel.Interop.CorelDRAW.cdrUnit.cdrMillimeter))    'mmToPixels:
             If Me.cb2.Checked = True Then
                 ' One dot of diameter rba is placed at the rectangle centre.
                 rаа = Globals.CorelApp.ActiveLayer.CreateEllipse2(ra / 2, rb / 2, rba / 2, 0, , , 0)
@@ -160,7 +160,7 @@ Partial Public Class frmMain
             r9.Fill.UniformColor.RGBAssign(&HFF, &HFF, &HFF)
             r9.Outline.Color.RGBAssign(&HB2, &HB2, &HB2)
             r9.ConvertToCurves()
-            rс1 = (Globals.CorelApp.ActiveDocument.ToUnits(ledSize, CorelDRAW.cdrUnit.cdrMillimeter))    'mmToPixels:**
+            rс1 = (Globals.CorelApp.ActiveDocument.ToUnits(ledSize, Corel.Interop.CorelDRAW.cdrUnit.cdrMillimeter))    'mmToPixels:**
             '-------------------------first сircul
             If Me.cb2.Checked = True Then
                 ' The two dots sit half the height in from each end. For example, 40x10 puts them
@@ -210,7 +210,7 @@ Partial Public Class frmMain
             r9.Fill.UniformColor.RGBAssign(&HFF, &HFF, &HFF)
             r9.Outline.Color.RGBAssign(&HB2, &HB2, &HB2)
             r9.ConvertToCurves()
-            rс1 = (Globals.CorelApp.ActiveDocument.ToUnits(ledSize, CorelDRAW.cdrUnit.cdrMillimeter))    'mmToPixels:**
+            rс1 = (Globals.CorelApp.ActiveDocument.ToUnits(ledSize, Corel.Interop.CorelDRAW.cdrUnit.cdrMillimeter))    'mmToPixels:**
             '-------------------------first сircul
             If Me.cb2.Checked = True Then
                 r1 = Globals.CorelApp.ActiveLayer.CreateEllipse2(ra8 / 2, ra8 / 2, rс1 / 2, 0, , , 0)
@@ -261,7 +261,7 @@ Partial Public Class frmMain
             r9.Fill.UniformColor.RGBAssign(&HFF, &HFF, &HFF)
             r9.Outline.Color.RGBAssign(&HB2, &HB2, &HB2)
             r9.ConvertToCurves()
-            t1 = (Globals.CorelApp.ActiveDocument.ToUnits(ledSize, CorelDRAW.cdrUnit.cdrMillimeter))    'mmToPixels:**
+            t1 = (Globals.CorelApp.ActiveDocument.ToUnits(ledSize, Corel.Interop.CorelDRAW.cdrUnit.cdrMillimeter))    'mmToPixels:**
 
             If Me.cb2.Checked = True Then
                 Dim er As Integer         'концентрический
@@ -272,10 +272,10 @@ Partial Public Class frmMain
                 ' This duplicates ActiveShape, so the rectangle r9 must still be active. It is
                 ' then halved about its centre.
                 rа = Globals.CorelApp.ActiveShape.Duplicate(0, 0)
-                Globals.CorelApp.ActiveDocument.ReferencePoint = CorelDRAW.cdrReferencePoint.cdrCenter
+                Globals.CorelApp.ActiveDocument.ReferencePoint = Corel.Interop.CorelDRAW.cdrReferencePoint.cdrCenter
                 rа.SetSize(r3 / 2, r4 / 2)
                 rа.ConvertToCurves()
-                Globals.CorelApp.ActiveDocument.ReferencePoint = CorelDRAW.cdrReferencePoint.cdrBottomLeft
+                Globals.CorelApp.ActiveDocument.ReferencePoint = Corel.Interop.CorelDRAW.cdrReferencePoint.cdrBottomLeft
                 ' Indices 0 to 4 exist, but only 1 to 4 are used, matching the 1-based
                 ' Curve.Nodes.
                 ReDim xx(4)
@@ -322,7 +322,7 @@ Partial Public Class frmMain
             r9.Fill.UniformColor.RGBAssign(&HFF, &HFF, &HFF)
             r9.Outline.Color.RGBAssign(&HB2, &HB2, &HB2)
             r9.ConvertToCurves()
-            rс1 = Globals.CorelApp.ActiveDocument.ToUnits(ledSize, CorelDRAW.cdrUnit.cdrMillimeter)    'mmToPixels:**
+            rс1 = Globals.CorelApp.ActiveDocument.ToUnits(ledSize, Corel.Interop.CorelDRAW.cdrUnit.cdrMillimeter)    'mmToPixels:**
 
             If Me.cb2.Checked = True Then
 
@@ -343,7 +343,7 @@ Partial Public Class frmMain
                 ' This blends the active shape into ra1 in 4 steps. Separate turns the in-between
                 ' dots into ordinary shapes in rс, so they can be grouped. With ends at r7 / 2 and
                 ' r6 - r7 / 2, 70x10 gives dots at 5, 17, 29, 41, 53 and 65.
-                rс = Globals.CorelApp.ActiveShape.CreateBlend(ra1, 4, CorelDRAW.cdrFountainFillBlendType.cdrDirectFountainFillBlend, CorelDRAW.cdrBlendMode.cdrBlendSteps, 0, 0, False, Nothing, False, 0, 0, False).Separate
+                rс = Globals.CorelApp.ActiveShape.CreateBlend(ra1, 4, Corel.Interop.CorelDRAW.cdrFountainFillBlendType.cdrDirectFountainFillBlend, Corel.Interop.CorelDRAW.cdrBlendMode.cdrBlendSteps, 0, 0, False, Nothing, False, 0, 0, False).Separate
 
                 r9.CreateSelection()
                 ra1.AddToSelection()

@@ -422,4 +422,9 @@ cleanup:
     End Sub
 
 
+    'PLACEHOLDER until its issue writes it
+    Private Sub Cut_Shape2()
+        Throw New NotImplementedException()
+    End Sub
+
 End Class

@@ -330,4 +330,9 @@ sortie:
 
 #End Region
 
+    'PLACEHOLDER until its issue writes it
+    Private Sub ShapeList()
+        Throw New NotImplementedException()
+    End Sub
+
 End Class

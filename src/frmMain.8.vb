@@ -414,4 +414,14 @@ L0:
         CorelApplication.Windows.Refresh()
 
     End Sub
+    'PLACEHOLDER until its issue writes it
+    Private Sub ShowOriginal()
+        Throw New NotImplementedException()
+    End Sub
+
+    'PLACEHOLDER until its issue writes it
+    Private Sub IOutlineIndividual(ByVal shape As Shape, ByVal stepWidth As Double, ByVal width As Double, ByVal image As Shape)
+        Throw New NotImplementedException()
+    End Sub
+
 End Class

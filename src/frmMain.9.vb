@@ -456,4 +456,14 @@ EndOnError:
 
     End Sub
 
+    'PLACEHOLDER until its issue writes it
+    Private Sub LEDTrace_Closed_Path_Ausrichten()
+        Throw New NotImplementedException()
+    End Sub
+
+    'PLACEHOLDER until its issue writes it
+    Private Sub LEDTrace_Krummer_Offset_Maker_mit_Size(ByVal shNewObj As Core.Shape, ByVal density As Double, ByVal size As Double, ByVal template As Core.Shape)
+        Throw New NotImplementedException()
+    End Sub
+
 End Class

@@ -32,6 +32,15 @@ Partial Public Class frmMain
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
+    ''' <summary>
+    ''' The host application under the name frmMain.4 and frmMain.9 use.
+    ''' </summary>
+    Friend ReadOnly Property CorelDRAW As Corel.Interop.CorelDRAW.Application
+        Get
+            Return Globals.CorelApp
+        End Get
+    End Property
+
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.

@@ -674,4 +674,9 @@ L0:
             NumericUpDown2.Value = NumericUpDown1.Value
         End If
     End Sub
+    'PLACEHOLDER until its issue writes it
+    Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        Throw New NotImplementedException()
+    End Sub
+
 End Class
