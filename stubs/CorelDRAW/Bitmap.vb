@@ -91,7 +91,7 @@ Public Class ExportFilter
         For Each c In pix.Distinct()
             nearest(c) = CByte(Enumerable.Range(0, palette.Count).OrderBy(Function(i) ColorDist(c, palette(i))).First())
         Next
-        Dim stride = (Width + 3) \ 4 * 4
+        Dim stride = ((Width + 3) \ 4) * 4
         Using ms As New MemoryStream, w As New BinaryWriter(ms)
             Dim offset = 14 + 40 + 256 * 4
             w.Write(CShort(&H4D42)) : w.Write(offset + stride * Height) : w.Write(0) : w.Write(offset)

@@ -51,7 +51,9 @@ Friend Module Geometry
 
     ''' <summary>Offsets closed paths (and, outward, open ones) by delta: positive grows, negative shrinks.</summary>
     Friend Function Offset(ByVal closed As PathsD, ByVal open As PathsD, ByVal delta As Double, ByVal join As JoinType, ByVal ends As EndType, ByVal miter As Double) As PathsD
-        Dim r = Clipper.InflatePaths(closed, delta, join, EndType.Polygon, miter, Digits)
+        ' Areas are even-odd, as everywhere here: holes are made holes before offsetting.
+        Dim areas = Clipper.Union(closed, New PathsD, FillRule.EvenOdd, Digits)
+        Dim r = Clipper.InflatePaths(areas, delta, join, EndType.Polygon, miter, Digits)
         If delta > 0 AndAlso open.Count > 0 Then
             r = Clipper.Union(r, Clipper.InflatePaths(open, delta, join, ends, miter, Digits), FillRule.NonZero, Digits)
         End If

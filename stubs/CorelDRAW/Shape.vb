@@ -276,13 +276,13 @@ Public Class Shape
     ''' <summary>The size the shape had before it was rotated.</summary>
     Public ReadOnly Property OriginalWidth As Double
         Get
-            Return Doc.FromMm(Lead.UnturnedBox().W)
+            Return Math.Round(Doc.FromMm(Lead.UnturnedBox().W), 9)
         End Get
     End Property
 
     Public ReadOnly Property OriginalHeight As Double
         Get
-            Return Doc.FromMm(Lead.UnturnedBox().H)
+            Return Math.Round(Doc.FromMm(Lead.UnturnedBox().H), 9)
         End Get
     End Property
 
@@ -452,39 +452,40 @@ Public Class Shape
         Doc.SelectOnly(parts)
     End Sub
 
-    ''' <summary>The part of this shape (lines and areas) inside the target's outline, as a new curve; Nothing when they miss.</summary>
+    ''' <summary>What the two shapes have in common, as a new curve: the shared area, and the pieces of either
+    ''' one's lines that lie inside the other's outline. Nothing when they miss.</summary>
     Public Function Intersect(ByVal TargetShape As Shape, Optional ByVal LeaveSource As Boolean = True, Optional ByVal LeaveTarget As Boolean = True) As Shape
-        Dim closed As New PathsD, open As New PathsD, clipBy As New PathsD
-        For Each s In Leaves()
-            closed.AddRange(s.Geo.ToPaths(True))
-            open.AddRange(s.Geo.ToPaths(False))
-        Next
-        For Each s In TargetShape.Leaves()
-            clipBy.AddRange(s.Geo.ToPaths(True))
-        Next
-        Dim closedOut As PathsD = Nothing, openOut As PathsD = Nothing
-        Geometry.Clip(closed, open, clipBy, closedOut, openOut)
+        Dim areas As PathsD = Nothing, pieces As PathsD = Nothing, more As PathsD = Nothing
+        Geometry.Clip(Paths(True), Paths(False), TargetShape.Paths(True), areas, pieces)
+        Geometry.Clip(New PathsD, TargetShape.Paths(False), Paths(True), Nothing, more)
+        pieces.AddRange(more)
         ' Pieces of a line keep the line's direction.
-        If open.Count > 0 Then
-            Dim a = open(0)(0), b = open(0)(open(0).Count - 1)
-            For Each p In openOut
-                Dim q0 = p(0), q1 = p(p.Count - 1)
-                If (q1.x - q0.x) * (b.x - a.x) + (q1.y - q0.y) * (b.y - a.y) < 0 Then p.Reverse()
-            Next
-        End If
+        Dim lines = Paths(False).Concat(TargetShape.Paths(False)).ToList()
+        For Each p In pieces
+            Dim a = lines(0)(0), b = lines(0).Last(), q0 = p(0), q1 = p.Last()
+            If (q1.x - q0.x) * (b.x - a.x) + (q1.y - q0.y) * (b.y - a.y) < 0 Then p.Reverse()
+        Next
         Dim r As Shape = Nothing
-        If closedOut.Count + openOut.Count > 0 Then
-            Dim c = Curve.FromPaths(Doc, closedOut, True)
-            c.Paths.AddRange(Curve.FromPaths(Doc, openOut, False).Paths)
-            For Each sp In c.Paths
-                sp.Curve = c
+        If areas.Count + pieces.Count > 0 Then
+            Dim c = Curve.FromPaths(Doc, areas, True)
+            For Each p In pieces
+                c.AddPath(p, False)
             Next
             r = New Shape(Doc, Kinds.Curve, c)
-            r.StyleFrom(TargetShape)
+            r.StyleFrom(If(Paths(True).Count > 0, Me, TargetShape))
             Doc.Layer.Add(r)
         End If
         If Not LeaveSource Then Delete()
         If Not LeaveTarget Then TargetShape.Delete()
+        Return r
+    End Function
+
+    ''' <summary>The closed (or open) subpaths of the shape and the shapes in it.</summary>
+    Friend Function Paths(ByVal closed As Boolean) As PathsD
+        Dim r As New PathsD
+        For Each leaf In Leaves()
+            r.AddRange(leaf.Geo.ToPaths(closed))
+        Next
         Return r
     End Function
 
@@ -506,11 +507,7 @@ Public Class Shape
         Dim ends = EndType.Round
         If EndCapType = cdrContourEndCapType.cdrContourButt Then ends = EndType.Butt
         If EndCapType = cdrContourEndCapType.cdrContourSquareCap Then ends = EndType.Square
-        Dim closed As New PathsD, open As New PathsD
-        For Each s In Leaves()
-            closed.AddRange(s.Geo.ToPaths(True))
-            open.AddRange(s.Geo.ToPaths(False))
-        Next
+        Dim closed = Paths(True), open = Paths(False)
         Dim sign = If(Direction = cdrContourDirection.cdrOffsetOut, 1, -1)
         Dim fx As New Effect(Me)
         For k = 1 To Math.Max(1, Steps)
