@@ -70,7 +70,7 @@ Public Class Shapes
                     Continue For
                 End If
                 Dim key = LCase(Split(term, ":")(0)), value = Split(term, ":")(1)
-                Dim col = s.Fill.UniformColor
+                Dim col = If(s.Fill.Shown(), New Color With {.R = -1, .G = -1, .B = -1})
                 Select Case key
                     Case "rgbred" : If col.R <> CInt(value) Then Return False
                     Case "rgbgreen" : If col.G <> CInt(value) Then Return False
