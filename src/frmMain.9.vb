@@ -210,7 +210,7 @@ Partial Public Class frmMain
                             TempShape2.Fill.ApplyUniformFill(TC)
                         End If
                     End If
-                    Call LEDTrace_Krummer_Offset_Maker_mit_Size(shNewObj, dblDens, M, TempShape2)
+                    Call LEDTrace_Krummer_Offset_Maker_mit_Size(shTempShape, dblDens, M, TempShape2)
 
                     shTempShape.Delete()
                 Next
@@ -431,18 +431,18 @@ EndOnError:
     Private Sub LEDTrace_Info_after_Clic(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LEDTrace_lb_close.Click
         LEDTrace_gb_krumme_Aktion.Show()
         Dim lw As Long
-        lw = Me.Left
+        lw = LEDTrace_gb_Krummer_Offset_Maker.Parent.PointToScreen(Point.Empty).X
 
         Dim da As Long, gb As Long
-        da = Me.Top
+        da = LEDTrace_gb_Krummer_Offset_Maker.Parent.PointToScreen(Point.Empty).Y
 
         Dim dc As Long
 
         dc = LEDTrace_gb_Krummer_Offset_Maker.Left + LEDTrace_lb_close.Left
         gb = Me.LEDTrace_gb_Krummer_Offset_Maker.Bottom
 
-        ' The panel is positioned in screen coordinates from the form's own position plus the
-        ' offsets of the controls inside it.
+        ' The panel is positioned in screen coordinates from the position of the panel that holds
+        ' the group box (which follows the window's scrolling) plus the offsets of the controls inside it.
         LEDTrace_gb_krumme_Aktion.Left = lw + dc + 0
         LEDTrace_gb_krumme_Aktion.Top = da + gb + 26
 
@@ -456,14 +456,23 @@ EndOnError:
 
     End Sub
 
-    'PLACEHOLDER until its issue writes it
+    ''' <summary>
+    ''' Makes the LED template: a circle of the settings file's LED diameter, centred on the first
+    ''' node of the traced curve (the active shape). It is left as the active shape; the caller
+    ''' deletes it after the run.
+    ''' </summary>
     Private Sub LEDTrace_Closed_Path_Ausrichten()
-        Throw New NotImplementedException()
+        Dim nrFirst As Core.Node = CorelDRAW.ActiveShape.Curve.Nodes.All.FirstNode
+        Dim dblLed As Double = CorelDRAW.ActiveDocument.ToUnits(ledSize, Core.cdrUnit.cdrMillimeter)
+        CorelDRAW.ActiveLayer.CreateEllipse2(nrFirst.PositionX, nrFirst.PositionY, dblLed / 2).CreateSelection()
     End Sub
 
-    'PLACEHOLDER until its issue writes it
+    ''' <summary>
+    ''' Places copies of the template along every subpath of the shape, density apart and size
+    ''' wide, as the cutter lines place theirs (Create_SelectedShape); the copies stay selected.
+    ''' </summary>
     Private Sub LEDTrace_Krummer_Offset_Maker_mit_Size(ByVal shNewObj As Core.Shape, ByVal density As Double, ByVal size As Double, ByVal template As Core.Shape)
-        Throw New NotImplementedException()
+        Create_SelectedShape(shNewObj, density, size, template)
     End Sub
 
 End Class
