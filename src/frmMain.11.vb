@@ -8,7 +8,14 @@ Partial Public Class frmMain
     Dim xPath As String
     Private pbars As Form
     Private prog As ProgressBar
-    Dim width_factor As Int16
+    ''' <summary>
+    ''' The width factor that Form1_Load computes into SignLetterEntry (window width / 404).
+    ''' </summary>
+    ReadOnly Property width_factor As Int16
+        Get
+            Return SignLetterEntry
+        End Get
+    End Property
 #Region "diverses Procs"
     Private Sub saveSettings(sender As Object, e As EventArgs) Handles btnSaveSettings.Click
         Try
@@ -306,9 +313,14 @@ ByeBye:
 
     End Sub
 #End Region
-    'PLACEHOLDER until its issue writes it
+    ''' <summary>
+    ''' Prepares the source, the shape selected last: positions are read and set at the centre and
+    ''' the source is turned back to angle 0, so each copy takes a found shape's centre and angle.
+    ''' </summary>
     Private Sub PrepareReplace()
-        Throw New NotImplementedException()
+        Dim oSource As Shape = CorelApp.ActiveShape
+        CorelApp.ActiveDocument.ReferencePoint = cdrReferencePoint.cdrCenter
+        oSource.Rotate(-oSource.RotationAngle)
     End Sub
 
 End Class
