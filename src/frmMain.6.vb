@@ -1,4 +1,4 @@
-Imports System.Math
+﻿Imports System.Math
 Imports Corel.Interop.CorelDRAW
 Imports cdrShape = Corel.Interop.CorelDRAW.Shape
 Imports cdrShapeRange = Corel.Interop.CorelDRAW.ShapeRange
@@ -422,9 +422,12 @@ cleanup:
     End Sub
 
 
-    'PLACEHOLDER until its issue writes it
+    ''' <summary>
+    ''' Makes the cutter: one LED module as the LED module panel sets it, drawn at the origin and
+    ''' left as the active shape.
+    ''' </summary>
     Private Sub Cut_Shape2()
-        Throw New NotImplementedException()
+        DrawLedShape()
     End Sub
 
 End Class
