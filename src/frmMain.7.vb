@@ -330,9 +330,12 @@ sortie:
 
 #End Region
 
-    'PLACEHOLDER until its issue writes it
+    ''' <summary>
+    ''' The template of the matrix: the LED module set on the module panel, drawn at the origin
+    ''' and left as the active shape (the selected outlines are no longer selected).
+    ''' </summary>
     Private Sub ShapeList()
-        Throw New NotImplementedException()
+        DrawLedShape()
     End Sub
 
 End Class
