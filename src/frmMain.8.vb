@@ -414,14 +414,25 @@ L0:
         CorelApplication.Windows.Refresh()
 
     End Sub
-    'PLACEHOLDER until its issue writes it
+    ''' <summary>
+    ''' The original image placed along the outlines: the LED module set on the module panel,
+    ''' drawn at the origin and left as the active shape.
+    ''' </summary>
     Private Sub ShowOriginal()
-        Throw New NotImplementedException()
+        DrawLedShape()
     End Sub
 
-    'PLACEHOLDER until its issue writes it
+    ''' <summary>
+    ''' Places copies of the image along every subpath of the shape at a pitch of width +
+    ''' stepWidth, turned along the path, as the cutter lines place theirs; the copies are left
+    ''' selected.
+    ''' </summary>
     Private Sub IOutlineIndividual(ByVal shape As Shape, ByVal stepWidth As Double, ByVal width As Double, ByVal image As Shape)
-        Throw New NotImplementedException()
+        ' A piece split from a closed path (any contour; an open-path run when kr is set) leaves
+        ' its last copy to the piece that starts there, so a corner gets one copy; an open path
+        ' gets one at both ends.
+        chkFinalPick.Checked = SetOpenCheckBox.Checked AndAlso Not kr
+        Create_SelectedShape(shape, stepWidth, width, image)
     End Sub
 
 End Class
