@@ -72,8 +72,8 @@ Public Class frmCount
                 ' errorh with the table only partly filled. An "_" inside a field shifts all later
                 ' fields.
                 Strin = Split(Titolo, "_")(1)
-                currUnit = Split(Titolo, "_")(2)
-                objInfo = Split(Titolo, "_")(3)
+                objInfo = Split(Titolo, "_")(2)
+                currUnit = Split(Titolo, "_")(3)
 
                 Dim col1 As String = ConvertDecimal(Trim(Split(Titolo, "_")(4)))
                 Dim col2 As String = ConvertDecimal(Trim(Split(Titolo, "_")(5)))
@@ -109,10 +109,10 @@ Public Class frmCount
 
                 ListView1.Items(f).SubItems.Add(objInfo)
                 ListView1.Items(f).SubItems.Add(currUnit)
+                ListView1.Items(f).SubItems.Add(sr.Shapes.Count.ToString())
                 ListView1.Items(f).SubItems.Add(col1)
                 ListView1.Items(f).SubItems.Add(col2)
 
-                ListView1.Items(f).SubItems.Add(sr.Shapes.Count.ToString())
                 ListView1.Items(f).SubItems.Add(CableRow.ToString())
                 ListView1.Items(f).SubItems.Add(WattRow.ToString())
 
@@ -230,10 +230,10 @@ errorh:
                 objWriter.Write(Label2.Text.ToString())
                 objWriter.WriteLine()
                 objWriter.Write("Total cable (meter):")
-                objWriter.Write(Label4.Text.ToString())
+                objWriter.Write(Label6.Text.ToString())
                 objWriter.WriteLine()
                 objWriter.Write("Total power (Watt):")
-                objWriter.Write(Label6.Text.ToString())
+                objWriter.Write(Label4.Text.ToString())
 
                 objWriter.Close()
                 objWriter = Nothing
@@ -265,9 +265,9 @@ errorh:
                 Dim currUnit As String = ListView1.Items.Item(i).SubItems(4).Text
 
 
-                ' Built in the same field order as the search in the Load loop, so a picked row
-                ' reselects the shapes it counted. Only srF, the tagged shapes found at load, is
-                ' searched.
+                ' Built in the order of the name's fields (group, colour code, description), as
+                ' Load splits and searches them, so a picked row reselects the shapes it counted.
+                ' Only srF, the tagged shapes found at load, is searched.
                 srF.Shapes.FindShapes(,,, "LedTool5_" + Strin + "_" + objInfo + "_" + currUnit + "_").CreateSelection()
             End If
 
