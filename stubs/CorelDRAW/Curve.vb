@@ -294,12 +294,6 @@ Public Class Nodes
         End Get
     End Property
 
-    Public ReadOnly Property Count As Integer
-        Get
-            Return mCurve.AllNodes().Count
-        End Get
-    End Property
-
     Public Function All() As NodeRange
         Dim r As New NodeRange
         r.Items.AddRange(mCurve.AllNodes())
