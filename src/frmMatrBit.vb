@@ -194,7 +194,7 @@ L0:
         markobj.Finish()
 
         'Перезаписывает изображение из файла c конвертацией в увязанную палитру
-        tempDrImage = System.Drawing.Image.FromFile(corelpath)
+        tempDrImage = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(corelpath)))
         ' GDI+ cannot SetPixel on an indexed bitmap, so the paletted export is redrawn into a
         ' 24bpp copy before any pixel edits.
         bmp2 = CreateNonIndexedImage(tempDrImage)
@@ -204,8 +204,8 @@ L0:
         PictureBox1.Width = gridWidth
         PictureBox1.Height = gridHeight
         PictureBox1.Image = bmp2
-        ' Image.FromFile keeps the file locked until disposed. Disposing here lets the next export
-        ' overwrite the file and lets Button3 delete it.
+        ' The image is read from the file's bytes, so the file stays free for the next export and
+        ' for Button3 to delete it.
         tempDrImage.Dispose()
     End Sub
 
@@ -602,7 +602,7 @@ L0:
 
                 End If
 
-                If CheckBox1.Checked Then
+                If Not CheckBox1.Checked Then
                     selg.Delete()
                 End If
 
@@ -674,9 +674,11 @@ L0:
             NumericUpDown2.Value = NumericUpDown1.Value
         End If
     End Sub
-    'PLACEHOLDER until its issue writes it
+
     Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        Throw New NotImplementedException()
+        ' The grabbed point of the picture. PictureBox1_MouseMove scrolls Panel1 by the cursor's
+        ' move from it, so the point stays under the cursor.
+        formPos = New Point(e.X, e.Y)
     End Sub
 
 End Class
