@@ -67,7 +67,7 @@ Public Class Shape
         Return s
     End Function
 
-    ''' <summary>Fill, outline and name taken over from another shape.</summary>
+    ''' <summary>Fill and outline taken over from another shape.</summary>
     Friend Sub StyleFrom(ByVal other As Shape)
         mFill.CopyFrom(other.Lead.mFill)
         mOutline.CopyFrom(other.Lead.mOutline)
