@@ -113,7 +113,7 @@ Partial Class frmEdit
         Me.Button4.Name = "Button4"
         Me.Button4.Size = New System.Drawing.Size(91, 25)
         Me.Button4.TabIndex = 4
-        Me.Button4.Text = "Repor"
+        Me.Button4.Text = "Guardar"
         Me.Button4.UseVisualStyleBackColor = True
         '
         'Button3
@@ -124,7 +124,7 @@ Partial Class frmEdit
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(68, 25)
         Me.Button3.TabIndex = 4
-        Me.Button3.Text = "Anular"
+        Me.Button3.Text = "Repor"
         Me.Button3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Button3.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         Me.Button3.UseVisualStyleBackColor = True
@@ -137,7 +137,7 @@ Partial Class frmEdit
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(65, 25)
         Me.Button2.TabIndex = 4
-        Me.Button2.Text = "Guardar"
+        Me.Button2.Text = "Anular"
         Me.Button2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Button2.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         Me.Button2.UseVisualStyleBackColor = True

@@ -50,6 +50,8 @@ Public Class frmEdit
             CorelApp.ActiveDocument.Unit = Unidade
 
             Dim Ind = ComboBox1.SelectedIndex
+            ' The edited cell is left first, so the grid can clear its columns under it.
+            DataGridView1.CurrentCell = Nothing
 
             ' References 0 and 6 use the single Values layout, and 1 to 5 use the Values1/Values2
             ' layout; these indices are hard-coded here, in the picture choice and in the save.
