@@ -298,6 +298,7 @@ Partial Public Class frmMain
         Me.NumericLEDdiameter = New System.Windows.Forms.NumericUpDown
         Me.buttonApplySizeToAllLED = New System.Windows.Forms.Button
         Me.gbLayout = New System.Windows.Forms.GroupBox
+        Me.pnlParts = New System.Windows.Forms.Panel
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
         Me.AutoLayoutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ManualLayoutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -415,6 +416,7 @@ Partial Public Class frmMain
         CType(Me.NumericLEDwidth, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.NumericLEDdiameter, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.gbLayout.SuspendLayout()
+        Me.pnlParts.SuspendLayout()
         Me.MenuStrip1.SuspendLayout()
         Me.pnlAutoLayout.SuspendLayout()
         Me.pnlManualLayout.SuspendLayout()
@@ -1803,7 +1805,7 @@ Partial Public Class frmMain
         Me.gbSignLetters.Controls.Add(Me.pnlConnectToDataBase)
         Me.gbSignLetters.Controls.Add(Me.pnlPriceList)
         Me.gbSignLetters.Controls.Add(Me.pnlUploadData)
-        Me.gbSignLetters.Location = New System.Drawing.Point(3, 327)
+        Me.gbSignLetters.Location = New System.Drawing.Point(3, 2)
         Me.gbSignLetters.Name = "gbSignLetters"
         Me.gbSignLetters.Size = New System.Drawing.Size(372, 290)
         Me.gbSignLetters.TabIndex = 9
@@ -2289,7 +2291,7 @@ Partial Public Class frmMain
         Me.gbLedModule.Controls.Add(Me.cb1)
         Me.gbLedModule.Controls.Add(Me.cb2)
         Me.gbLedModule.Controls.Add(Me.btnDrawLedShape)
-        Me.gbLedModule.Location = New System.Drawing.Point(3, 623)
+        Me.gbLedModule.Location = New System.Drawing.Point(3, 298)
         Me.gbLedModule.Name = "gbLedModule"
         Me.gbLedModule.Size = New System.Drawing.Size(372, 104)
         Me.gbLedModule.TabIndex = 10
@@ -2392,7 +2394,7 @@ Partial Public Class frmMain
         Me.gbCutLines.Controls.Add(Me.chkFinalPick)
         Me.gbCutLines.Controls.Add(Me.cmdAddCutLine)
         Me.gbCutLines.Controls.Add(Me.cmdUndo)
-        Me.gbCutLines.Location = New System.Drawing.Point(3, 733)
+        Me.gbCutLines.Location = New System.Drawing.Point(3, 408)
         Me.gbCutLines.Name = "gbCutLines"
         Me.gbCutLines.Size = New System.Drawing.Size(372, 128)
         Me.gbCutLines.TabIndex = 11
@@ -2524,7 +2526,7 @@ Partial Public Class frmMain
         Me.gbBitmapMatrix.Controls.Add(Me.menuRibbonPrefs)
         Me.gbBitmapMatrix.Controls.Add(Me.cdrButtonRun)
         Me.gbBitmapMatrix.Controls.Add(Me.cdrButtonUndo)
-        Me.gbBitmapMatrix.Location = New System.Drawing.Point(3, 867)
+        Me.gbBitmapMatrix.Location = New System.Drawing.Point(3, 542)
         Me.gbBitmapMatrix.Name = "gbBitmapMatrix"
         Me.gbBitmapMatrix.Size = New System.Drawing.Size(372, 128)
         Me.gbBitmapMatrix.TabIndex = 12
@@ -2648,7 +2650,7 @@ Partial Public Class frmMain
         Me.gbContour.Controls.Add(Me.SplitupCheckBox)
         Me.gbContour.Controls.Add(Me.DoneButtonv12)
         Me.gbContour.Controls.Add(Me.undoButtonv12)
-        Me.gbContour.Location = New System.Drawing.Point(3, 1001)
+        Me.gbContour.Location = New System.Drawing.Point(3, 676)
         Me.gbContour.Name = "gbContour"
         Me.gbContour.Size = New System.Drawing.Size(372, 128)
         Me.gbContour.TabIndex = 13
@@ -2781,7 +2783,7 @@ Partial Public Class frmMain
         Me.gbLedTrace.Controls.Add(Me.LEDTrace_CmdUndo)
         Me.gbLedTrace.Controls.Add(Me.LEDTrace_btn_Wait_am_Mitte)
         Me.gbLedTrace.Controls.Add(Me.LEDTracefrmMain_About)
-        Me.gbLedTrace.Location = New System.Drawing.Point(3, 1135)
+        Me.gbLedTrace.Location = New System.Drawing.Point(3, 810)
         Me.gbLedTrace.Name = "gbLedTrace"
         Me.gbLedTrace.Size = New System.Drawing.Size(372, 182)
         Me.gbLedTrace.TabIndex = 14
@@ -2958,7 +2960,7 @@ Partial Public Class frmMain
         Me.FormRecolorAladin.Controls.Add(Me.NumericLEDwidth)
         Me.FormRecolorAladin.Controls.Add(Me.NumericLEDdiameter)
         Me.FormRecolorAladin.Controls.Add(Me.buttonApplySizeToAllLED)
-        Me.FormRecolorAladin.Location = New System.Drawing.Point(3, 1323)
+        Me.FormRecolorAladin.Location = New System.Drawing.Point(3, 998)
         Me.FormRecolorAladin.Name = "FormRecolorAladin"
         Me.FormRecolorAladin.Size = New System.Drawing.Size(372, 166)
         Me.FormRecolorAladin.TabIndex = 15
@@ -3124,10 +3126,26 @@ Partial Public Class frmMain
         Me.gbLayout.Controls.Add(Me.btnReplaceWithActiveShape)
         Me.gbLayout.Controls.Add(Me.btnConvertToEllipse)
         Me.gbLayout.Controls.Add(Me.btnActivate)
-        Me.gbLayout.Location = New System.Drawing.Point(3, 1495)
+        Me.gbLayout.Location = New System.Drawing.Point(3, 1170)
         Me.gbLayout.Name = "gbLayout"
         Me.gbLayout.Size = New System.Drawing.Size(372, 232)
         Me.gbLayout.TabIndex = 16
+        '
+        'pnlParts
+        '
+        Me.pnlParts.AutoScroll = True
+        Me.pnlParts.Controls.Add(Me.gbSignLetters)
+        Me.pnlParts.Controls.Add(Me.gbLedModule)
+        Me.pnlParts.Controls.Add(Me.gbCutLines)
+        Me.pnlParts.Controls.Add(Me.gbBitmapMatrix)
+        Me.pnlParts.Controls.Add(Me.gbContour)
+        Me.pnlParts.Controls.Add(Me.gbLedTrace)
+        Me.pnlParts.Controls.Add(Me.FormRecolorAladin)
+        Me.pnlParts.Controls.Add(Me.gbLayout)
+        Me.pnlParts.Location = New System.Drawing.Point(0, 325)
+        Me.pnlParts.Name = "pnlParts"
+        Me.pnlParts.Size = New System.Drawing.Size(398, 350)
+        Me.pnlParts.TabIndex = 17
         Me.gbLayout.TabStop = False
         Me.gbLayout.Text = "Layout"
         '
@@ -3387,7 +3405,6 @@ Partial Public Class frmMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
-        Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(398, 675)
         Me.Controls.Add(Me.btnExitPath)
         Me.Controls.Add(Me.gbLineSet)
@@ -3410,14 +3427,7 @@ Partial Public Class frmMain
         Me.Controls.Add(Me.gbText)
         Me.Controls.Add(Me.gbConnector)
         Me.Controls.Add(Me.gbJ_shape)
-        Me.Controls.Add(Me.gbSignLetters)
-        Me.Controls.Add(Me.gbLedModule)
-        Me.Controls.Add(Me.gbCutLines)
-        Me.Controls.Add(Me.gbBitmapMatrix)
-        Me.Controls.Add(Me.gbContour)
-        Me.Controls.Add(Me.gbLedTrace)
-        Me.Controls.Add(Me.FormRecolorAladin)
-        Me.Controls.Add(Me.gbLayout)
+        Me.Controls.Add(Me.pnlParts)
         Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(204, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
@@ -3537,6 +3547,7 @@ Partial Public Class frmMain
         CType(Me.NumericLEDwidth, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.NumericLEDdiameter, System.ComponentModel.ISupportInitialize).EndInit()
         Me.gbLayout.ResumeLayout(False)
+        Me.pnlParts.ResumeLayout(False)
         Me.gbLayout.PerformLayout()
         Me.MenuStrip1.ResumeLayout(False)
         Me.MenuStrip1.PerformLayout()
@@ -3792,6 +3803,7 @@ Partial Public Class frmMain
     Friend WithEvents NumericLEDdiameter As System.Windows.Forms.NumericUpDown
     Friend WithEvents buttonApplySizeToAllLED As System.Windows.Forms.Button
     Friend WithEvents gbLayout As System.Windows.Forms.GroupBox
+    Friend WithEvents pnlParts As System.Windows.Forms.Panel
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents AutoLayoutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ManualLayoutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
