@@ -3,13 +3,9 @@
 ''' button.
 ''' </summary>
 Public Class frmPrint
-    Inherits System.Windows.Forms.Form
+    Inherits PopupForm
 
     Public Sub New()
-        Me.Text = "Print"
-        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
-        Me.ClientSize = New System.Drawing.Size(200, 100)
-        Me.TopMost = True
+        MyBase.New("Print")
     End Sub
 End Class
