@@ -1,4 +1,4 @@
-﻿Imports System.Math
+Imports System.Math
 Imports Corel.Interop.CorelDRAW
 Imports cdrShape = Corel.Interop.CorelDRAW.Shape
 Imports cdrShapeRange = Corel.Interop.CorelDRAW.ShapeRange
