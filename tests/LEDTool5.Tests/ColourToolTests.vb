@@ -77,7 +77,7 @@ Public Class ColourToolTests
     Public Sub SameColourSelectsTheLedsOfTheNarrowestShapeUnderTheClick()
         Dim f = StartMain()
         Try
-            Dim red1, red2, blue As Shape
+            Dim red1 As Shape = Nothing, red2 As Shape = Nothing, blue As Shape = Nothing
             Board(red1, red2, blue)
             Answer(Sub() f.SelectSameColor.PerformClick())
             Assert.Equal({red1, red2}, Selected())
@@ -90,7 +90,7 @@ Public Class ColourToolTests
     Public Sub SameNameSelectsTheShapesOfTheNarrowestShapesName()
         Dim f = StartMain()
         Try
-            Dim red1, red2, blue As Shape
+            Dim red1 As Shape = Nothing, red2 As Shape = Nothing, blue As Shape = Nothing
             Board(red1, red2, blue)
             blue.Fill.UniformColor.RGBAssign(255, 0, 0)
             Answer(Sub() f.SelectSameName.PerformClick())
@@ -104,7 +104,7 @@ Public Class ColourToolTests
     Public Sub SameSizeSelectsTheShapesOfTheNarrowestShapesSize()
         Dim f = StartMain()
         Try
-            Dim red1, red2, blue As Shape
+            Dim red1 As Shape = Nothing, red2 As Shape = Nothing, blue As Shape = Nothing
             Board(red1, red2, blue)
             red2.Name = "LED;c"
             Answer(Sub() f.SelectSameSize.PerformClick())
