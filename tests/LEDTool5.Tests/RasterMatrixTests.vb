@@ -15,25 +15,8 @@ Public Class RasterMatrixTests
     End Function
 
     ''' <summary>Presses frmMain's button, runs work on the dialog from its own message loop, answers every message.</summary>
-    Private Shared Function OnDialog(ByVal f As frmMain, ByVal work As Action(Of frmMatrBit)) As List(Of String)
-        Dim failed As Exception = Nothing
-        Dim shown = Answer(Sub() f.btnActiveObj2BinMatr.PerformClick(),
-                           Sub(w)
-                               If TypeOf w Is frmMatrBit Then
-                                   w.BeginInvoke(Sub()
-                                                     Try
-                                                         work(DirectCast(w, frmMatrBit))
-                                                     Catch ex As Exception
-                                                         failed = ex
-                                                     End Try
-                                                     w.Close()
-                                                 End Sub)
-                               Else
-                                   w.DialogResult = DialogResult.OK
-                               End If
-                           End Sub)
-        If failed IsNot Nothing Then Throw failed
-        Return shown
+    Private Shared Function OnMatrBit(ByVal f As frmMain, ByVal work As Action(Of frmMatrBit)) As List(Of String)
+        Return TestHost.OnDialog(Of frmMatrBit)(Sub() f.btnActiveObj2BinMatr.PerformClick(), work)
     End Function
 
     ''' <summary>Picks the template at (300, 300) with Button1 and builds the matrix with Button3.</summary>
@@ -69,7 +52,7 @@ Public Class RasterMatrixTests
         Try
             Drawing()
             Dim preview As Bitmap = Nothing, size As String = ""
-            Dim shown = OnDialog(f, Sub(d)
+            Dim shown = OnMatrBit(f, Sub(d)
                                         preview = New Bitmap(d.PictureBox1.Image)
                                         Build(d)
                                         size = d.Label4.Text
@@ -97,7 +80,7 @@ Public Class RasterMatrixTests
         Try
             Drawing()
             Dim label As String = ""
-            OnDialog(f, Sub(d)
+            OnMatrBit(f, Sub(d)
                             d.TrackBar1.Value = 100
                             Raise(d.TrackBar1, "OnScroll", EventArgs.Empty)
                             label = d.Label1.Text
@@ -131,7 +114,7 @@ Public Class RasterMatrixTests
             CorelApp.ActiveSelection.Group()
             sel.CreateSelection()
             Dim grey As New List(Of Integer)
-            OnDialog(f, Sub(d)
+            OnMatrBit(f, Sub(d)
                             d.CheckBox2.Checked = True
                             grey.Add(New Bitmap(d.PictureBox1.Image).GetPixel(10, 45).G)
                             d.CheckBox2.Checked = False
@@ -166,7 +149,7 @@ Public Class RasterMatrixTests
         Dim f = StartMain()
         Try
             Drawing()
-            OnDialog(f, Sub(d)
+            OnMatrBit(f, Sub(d)
                             d.ComboBox1.SelectedIndex = 1
                             Build(d)
                         End Sub)
@@ -188,7 +171,7 @@ Public Class RasterMatrixTests
         Try
             CorelApp.ActiveLayer.CreateRectangle2(0, 0, 10, 100).Fill.UniformColor.RGBAssign(0, 128, 0)
             Dim scroll As Point
-            OnDialog(f, Sub(d)
+            OnMatrBit(f, Sub(d)
                             Raise(d.PictureBox1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 50, 500, 0))
                             Raise(d.PictureBox1, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 40, 400, 0))
                             scroll = d.Panel1.AutoScrollPosition
@@ -204,11 +187,11 @@ Public Class RasterMatrixTests
         Dim f = StartMain()
         Try
             ' frmMain opens no dialog without a selection.
-            Assert.Equal({"Kein Objekt ausgewählt."}, OnDialog(f, Nothing))
+            Assert.Equal({"Kein Objekt ausgewählt."}, OnMatrBit(f, Nothing))
             Drawing()
             ' A click on the empty page picks nothing and leaves nothing selected, so exporting again
             ' finds no selection; Button3 then has no template.
-            Dim shown = OnDialog(f, Sub(d)
+            Dim shown = OnMatrBit(f, Sub(d)
                                         CorelApp.ActiveDocument.QueueUserClick(200, 200)
                                         d.Button1.PerformClick()
                                         d.Button4.PerformClick()

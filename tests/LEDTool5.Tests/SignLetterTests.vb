@@ -4,25 +4,8 @@ Public Class SignLetterTests
 
     ''' <summary>Presses btnSetFont and runs work on frmEdit from its own message loop; every message is answered.</summary>
     Private Shared Function OnEditor(ByVal f As frmMain, ByVal work As Action(Of frmEdit)) As List(Of String)
-        Dim failed As Exception = Nothing
         f.btnUploadData.PerformClick()
-        Dim shown = Answer(Sub() f.btnSetFont.PerformClick(),
-                           Sub(w)
-                               If TypeOf w Is frmEdit Then
-                                   w.BeginInvoke(Sub()
-                                                     Try
-                                                         work(DirectCast(w, frmEdit))
-                                                     Catch ex As Exception
-                                                         failed = ex
-                                                     End Try
-                                                     w.Close()
-                                                 End Sub)
-                               Else
-                                   w.DialogResult = DialogResult.OK
-                               End If
-                           End Sub)
-        If failed IsNot Nothing Then Throw failed
-        Return shown
+        Return OnDialog(Of frmEdit)(Sub() f.btnSetFont.PerformClick(), work)
     End Function
 
     ''' <summary>Types a key into a control as a user would; True when the control refused it.</summary>

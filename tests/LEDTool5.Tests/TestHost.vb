@@ -76,4 +76,29 @@ Public Module TestHost
         Return shown
     End Function
 
+    ''' <summary>
+    ''' Runs open, which shows a dialog of type T, and runs work on that dialog from its own message
+    ''' loop, then closes it; every other modal window is answered with OK. Returns the texts shown.
+    ''' </summary>
+    Public Function OnDialog(Of T As Form)(ByVal open As Action, ByVal work As Action(Of T)) As List(Of String)
+        Dim failed As Exception = Nothing
+        Dim shown = Answer(open,
+                           Sub(w)
+                               If TypeOf w Is T Then
+                                   w.BeginInvoke(Sub()
+                                                     Try
+                                                         work(DirectCast(w, T))
+                                                     Catch ex As Exception
+                                                         failed = ex
+                                                     End Try
+                                                     w.Close()
+                                                 End Sub)
+                               Else
+                                   w.DialogResult = DialogResult.OK
+                               End If
+                           End Sub)
+        If failed IsNot Nothing Then Throw failed
+        Return shown
+    End Function
+
 End Module
