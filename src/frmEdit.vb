@@ -129,6 +129,8 @@ Public Class frmEdit
                     DataGridView1.Rows.Add(m1)
                 Next
             End If
+            ' The grid began editing its first cell while it was filled: the editor shows its value.
+            DataGridView1.RefreshEdit()
 
             ' Each index has its own picture; a new reference shows the previous image until a
             ' branch is added.

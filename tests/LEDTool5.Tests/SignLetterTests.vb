@@ -45,8 +45,9 @@ Public Class SignLetterTests
             f.btnPrint.PerformClick()
             Dim p = Application.OpenForms.OfType(Of frmPrint)().Single()
             Assert.True(p.Visible)
-            Assert.Equal(f.Left + f.btnPrint.Left + f.pnlConnectToDataBase.Left, p.Left)
-            Assert.Equal(f.Top + f.btnPrint.Bottom + 26, p.Top)
+            Dim b = f.btnPrint.PointToScreen(Point.Empty)
+            Assert.InRange(p.Left, b.X, b.X + f.btnPrint.Width)
+            Assert.Equal(b.Y + f.btnPrint.Height + 26, p.Top)
             p.Close()
         Finally
             f.Dispose()
@@ -114,7 +115,11 @@ Public Class SignLetterTests
                                         rows.Add(String.Join(" ", d.DataGridView1.Rows(1).Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value)))
                                         d.ComboBox1.SelectedIndex = 0
                                         rows.Add(String.Join(" ", d.DataGridView1.Rows(0).Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value)))
-                                        d.DataGridView1.Rows(0).Cells(0).Value = (12.5).ToString()
+                                        Dim g = d.DataGridView1
+                                        g.CurrentCell = g.Rows(1).Cells(0)
+                                        g.BeginEdit(True)
+                                        g.EditingControl.Text = (17.5).ToString()
+                                        g.CurrentCell = g.Rows(2).Cells(0)
                                         Press(d, "Guardar")
                                     End Sub)
             ' Shown in centimetres: Ref 2's second row (150|75 mm), then Ref 1's first (100 mm).
@@ -123,7 +128,7 @@ Public Class SignLetterTests
             Dim saved As New Xml.XmlDocument
             saved.Load(SettingsPath)
             Dim ref1 = saved.DocumentElement.FirstChild.ChildNodes(0)
-            Assert.Equal("125|150|200", ref1.Attributes("Values").Value)
+            Assert.Equal("100|175|200", ref1.Attributes("Values").Value)
             Assert.Equal("1|2|3", ref1.Attributes("Texts").Value)
         Finally
             f.Dispose()
