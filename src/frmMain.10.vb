@@ -87,12 +87,13 @@ hell:
 
     Private Sub RecolorSameColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RecolorSameColor.Click
         Dialog.Show()
-        ' The dialog is shown first and then placed under the button: form left + button left +
-        ' container left, and form top + button bottom + 26.
+        ' The dialog is shown first and then placed under the button: the screen left of the
+        ' container's parent (which follows the scrolling) + button left + container left, and the
+        ' container's screen top + button bottom + 26.
         Dim dLeft As Long = RecolorSameColor.Left + FormRecolorAladin.Left
         Dim dTop As Long = RecolorSameColor.Bottom
-        Dialog.Left = Me.Left + dLeft + 0
-        Dialog.Top = Me.Top + dTop + 26
+        Dialog.Left = FormRecolorAladin.Parent.PointToScreen(Point.Empty).X + dLeft + 0
+        Dialog.Top = RecolorSameColor.Parent.PointToScreen(Point.Empty).Y + dTop + 26
 
     End Sub
 

@@ -370,12 +370,12 @@ Err_Routine:
         Dim btnprintTop As Long
         Dim ThisFormTop As Long
 
-        ThisFormLeft = Me.Left
-        ThisFormTop = Me.Top
+        ThisFormLeft = pnlConnectToDataBase.Parent.PointToScreen(Point.Empty).X
+        ThisFormTop = btnConnectToDataBase.Parent.PointToScreen(Point.Empty).Y
 
-        ' Converts to screen position by adding the panel's left edge and the form's left edge.
-        ' With the form at 100, the panel at 10 and the button at 20, the print window's left is
-        ' 130. Top uses the button's bottom edge plus 26 pixels.
+        ' Converts to screen position from the screen position of the box that holds the panel and
+        ' the button (which follows the window's scrolling), plus the panel's and the button's left
+        ' edges. Top uses the button's bottom edge plus 26 pixels.
         btnprintLeft = btnConnectToDataBase.Left + pnlConnectToDataBase.Left
         btnprintTop = btnConnectToDataBase.Bottom
         frmPrint.Left = ThisFormLeft + btnprintLeft + 0

@@ -134,11 +134,13 @@ Public Class ColourToolTests
     Public Sub RecolourShowsItsPopupUnderItsButton()
         Dim f = StartMain()
         Try
+            f.pnlParts.AutoScrollPosition = f.FormRecolorAladin.Location
             f.RecolorSameColor.PerformClick()
             Dim d = System.Windows.Forms.Application.OpenForms.OfType(Of Dialog).Single()
             Assert.True(d.Visible)
-            Assert.Equal(f.Left + f.FormRecolorAladin.Left + f.RecolorSameColor.Left, d.Left)
-            Assert.Equal(f.Top + f.RecolorSameColor.Bottom + 26, d.Top)
+            Dim b = f.RecolorSameColor.PointToScreen(System.Drawing.Point.Empty)
+            Assert.Equal(b.X, d.Left)
+            Assert.Equal(b.Y + f.RecolorSameColor.Height + 26, d.Top)
             d.Close()
         Finally
             f.Dispose()
