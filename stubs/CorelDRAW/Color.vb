@@ -33,6 +33,11 @@ Public Class Color
         RGBAssign(Source.R, Source.G, Source.B)
     End Sub
 
+    ''' <summary>Takes another colour's values without switching anything on.</summary>
+    Friend Sub Take(ByVal Source As Color)
+        R = Source.R : G = Source.G : B = Source.B
+    End Sub
+
     ''' <summary>Every colour here is RGB already.</summary>
     Public Sub ConvertToRGB()
     End Sub
@@ -46,15 +51,21 @@ Public Class FountainFill
     Public ReadOnly StartColor As New Color
 End Class
 
-''' <summary>No fill at first, as the host's default style has it.</summary>
+''' <summary>No fill at first, as the host's default style has it. A group's or a selection's passes a colour given to it on (Spread).</summary>
 Public Class Fill
     Public Property Type As cdrFillType = cdrFillType.cdrNoFill
     Public ReadOnly UniformColor As New Color
     Public ReadOnly Fountain As New FountainFill
+    Friend Spread As Action
 
     Public Sub New()
-        UniformColor.OnChange = Sub() Type = cdrFillType.cdrUniformFill
-        Fountain.StartColor.OnChange = Sub() Type = cdrFillType.cdrFountainFill
+        UniformColor.OnChange = Sub() SwitchTo(cdrFillType.cdrUniformFill)
+        Fountain.StartColor.OnChange = Sub() SwitchTo(cdrFillType.cdrFountainFill)
+    End Sub
+
+    Private Sub SwitchTo(ByVal fillType As cdrFillType)
+        Type = fillType
+        If Spread IsNot Nothing Then Spread()
     End Sub
 
     Public Sub ApplyUniformFill(ByVal Color As Color)
@@ -62,8 +73,8 @@ Public Class Fill
     End Sub
 
     Friend Sub CopyFrom(ByVal other As Fill)
-        UniformColor.CopyAssign(other.UniformColor)
-        Fountain.StartColor.CopyAssign(other.Fountain.StartColor)
+        UniformColor.Take(other.UniformColor)
+        Fountain.StartColor.Take(other.Fountain.StartColor)
         Type = other.Type
     End Sub
 
@@ -75,13 +86,17 @@ Public Class Fill
     End Function
 End Class
 
-''' <summary>A black hairline at first.</summary>
+''' <summary>A black hairline at first. A group's or a selection's passes a colour given to it on (Spread).</summary>
 Public Class Outline
     Public Property Type As cdrOutlineType = cdrOutlineType.cdrSolidOutline
     Public ReadOnly Color As New Color
+    Friend Spread As Action
 
     Public Sub New()
-        Color.OnChange = Sub() Type = cdrOutlineType.cdrSolidOutline
+        Color.OnChange = Sub()
+                             Type = cdrOutlineType.cdrSolidOutline
+                             If Spread IsNot Nothing Then Spread()
+                         End Sub
     End Sub
 
     Public Sub SetNoOutline()
@@ -89,7 +104,7 @@ Public Class Outline
     End Sub
 
     Friend Sub CopyFrom(ByVal other As Outline)
-        Color.CopyAssign(other.Color)
+        Color.Take(other.Color)
         Type = other.Type
     End Sub
 End Class

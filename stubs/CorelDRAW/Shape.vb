@@ -30,6 +30,18 @@ Public Class Shape
         Me.Doc = doc
         Me.Kind = kind
         Me.Geo = geo
+        If kind = Kinds.Group OrElse kind = Kinds.Selection Then
+            mFill.Spread = Sub() PassOn(True)
+            mOutline.Spread = Sub() PassOn(False)
+        End If
+    End Sub
+
+    ''' <summary>A colour given to a group's or a selection's fill (or outline) is given to every shape in it.</summary>
+    Private Sub PassOn(ByVal fill As Boolean)
+        For Each c In Children
+            If fill Then c.mFill.CopyFrom(mFill) Else c.mOutline.CopyFrom(mOutline)
+            c.PassOn(fill)
+        Next
     End Sub
 
     ''' <summary>The shape a selection stands for when it holds one or more shapes (its first).</summary>
@@ -156,15 +168,18 @@ Public Class Shape
         End Set
     End Property
 
+    ''' <summary>A selection's own record shows its first shape's; what is given to it is passed on.</summary>
     Public ReadOnly Property Fill As Fill
         Get
-            Return Lead.mFill
+            If Lead IsNot Me Then mFill.CopyFrom(Lead.mFill)
+            Return mFill
         End Get
     End Property
 
     Public ReadOnly Property Outline As Outline
         Get
-            Return Lead.mOutline
+            If Lead IsNot Me Then mOutline.CopyFrom(Lead.mOutline)
+            Return mOutline
         End Get
     End Property
 

@@ -41,6 +41,36 @@ Public Class BitmapMatrixTests
     End Sub
 
     <Fact>
+    Public Sub PickModeGivesEveryPartOfAGroupedTemplatesCopiesTheOutlinesFill()
+        Dim f = StartMain()
+        Try
+            Dim r = CorelApp.ActiveLayer.CreateRectangle2(0, 0, 100, 50)
+            r.Fill.UniformColor.RGBAssign(200, 30, 30)
+            CorelApp.ActiveLayer.CreateRectangle2(200, 0, 10, 10).Fill.UniformColor.RGBAssign(0, 200, 0)
+            CorelApp.ActiveLayer.CreateEllipse2(205, 5, 3).Fill.UniformColor.RGBAssign(250, 250, 0)
+            r.CreateSelection()
+            f.chkPickObj.Checked = True
+            f.radUseFill.Checked = True
+            CorelApp.ActiveDocument.QueueUserClick(205, 5)
+            Answer(Sub() f.cdrButtonRun.PerformClick())
+            ' The two stacked shapes are grouped as the template; every part of every copy in the outline is red.
+            Dim parts As New List(Of String)
+            For Each s As Shape In CorelApp.ActivePage.Shapes
+                Dim x, y, w, h As Double
+                s.GetBoundingBox(x, y, w, h)
+                If s.Type = cdrShapeType.cdrGroupShape AndAlso x < 100 Then
+                    For Each p As Shape In s.Shapes
+                        parts.Add(p.Fill.UniformColor.RGBRed & "," & p.Fill.UniformColor.RGBGreen & "," & p.Fill.UniformColor.RGBBlue)
+                    Next
+                End If
+            Next
+            Assert.Equal({"200,30,30"}, parts.Distinct())
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub StaggeredRowsInsetAndRefusals()
         Dim f = StartMain()
         Try
