@@ -15,7 +15,7 @@ Public Class frmCount
 
     Private Sub frmCount_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The normal path also falls through into errorh, so the cursor, redraw and events are
-        ' restored whether or not the count fails.
+        ' restored whether or not the count fails; a failure is shown.
         On Error GoTo errorh
 
         sr = cd.ActiveSelectionRange
@@ -130,7 +130,8 @@ Public Class frmCount
 
 
 errorh:
-        If cd.Documents.Count < 1 Then
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Exclamation)
+        If cd.Documents.Count > 0 Then
             cd.ActiveDocument.EndCommandGroup()
         End If
 
@@ -138,7 +139,7 @@ errorh:
         cd.Optimization = False
         cd.EventsEnabled = True
 
-        If cd.Documents.Count < 1 Then
+        If cd.Documents.Count > 0 Then
             cd.ActiveWindow.Refresh()
         End If
 

@@ -268,7 +268,7 @@ Public Class frmEdit
                         Dim ent11 As String
 
                         ent11 = ConverteDecimal(DataGridView1.Rows(r).Cells(0).Value.ToString)
-                        ent11 = CortaCasas(CStr(Math.Round(CorelApp.ActiveDocument.ToUnits(CDbl(ent11), Unidade), 3)))
+                        If ent11 <> String.Empty Then ent11 = CortaCasas(CStr(Math.Round(CorelApp.ActiveDocument.ToUnits(CDbl(ent11), Unidade), 3)))
 
                         If ent11 = String.Empty Then
                             ent11 = 0
@@ -340,12 +340,12 @@ Public Class frmEdit
                         Dim ent222 As String
 
                         ent222 = ConverteDecimal(DataGridView1.Rows(r).Cells(0).Value.ToString)
-                        ent222 = CortaCasas(CStr(Math.Round(CorelApp.ActiveDocument.ToUnits(CDbl(ent222), Unidade), 3)))
+                        If ent222 <> String.Empty Then ent222 = CortaCasas(CStr(Math.Round(CorelApp.ActiveDocument.ToUnits(CDbl(ent222), Unidade), 3)))
 
                         Dim ent233 As String
 
                         ent233 = ConverteDecimal(DataGridView1.Rows(r).Cells(1).Value.ToString)
-                        ent233 = CortaCasas(CStr(Math.Round(CorelApp.ActiveDocument.ToUnits(CDbl(ent233), Unidade), 3)))
+                        If ent233 <> String.Empty Then ent233 = CortaCasas(CStr(Math.Round(CorelApp.ActiveDocument.ToUnits(CDbl(ent233), Unidade), 3)))
 
                         If ent222 = String.Empty Then
                             ent222 = 0

@@ -72,9 +72,10 @@ Partial Public Class frmMain
         ' The template is deleted only when the loop completes; any error jumps past this to the
         ' cleanup block.
         s.Delete()
-' The cleanup block runs on both success and error paths and restores Optimization and
-' EventsEnabled, which would otherwise stay switched off.
+' The cleanup block runs on both success and error paths, shows an error, and restores
+' Optimization and EventsEnabled, which would otherwise stay switched off.
 hell:
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Exclamation)
         If app.Documents.Count > 0 Then app.ActiveDocument.EndCommandGroup()
         Me.Cursor = Cursors.Default
         frmW.Hide()
@@ -113,6 +114,8 @@ hell:
             ' Waits for a click on the page; x and y receive the clicked point in document
             ' coordinates.
             res = Not app.ActiveDocument.GetUserClick(x:=x, y:=y, ShiftState:=mShift) = 0
+            ' res is True when nothing was clicked (Escape or the time-out).
+            If res Then GoTo hell
             app.Optimization = True
             app.EventsEnabled = False
             Me.Cursor = Cursors.WaitCursor
@@ -132,13 +135,11 @@ hell:
                 Dim csNew As Shape = s.Shapes.FindShape(Query:=[cstr])
                 s = csNew
             End If
-            If s.Fill.Type = cdrFillType.cdrNoFill Then
+            If s.Fill.Type <> cdrFillType.cdrUniformFill Then
                 MsgBox(l.Language.GetString("copycolorNoFill"), MsgBoxStyle.Exclamation)
                 GoTo hell
             End If
             Dim themeColor As New Color
-            ' For a non-uniform fill, themeColor keeps its default value, and that value is what
-            ' gets searched for.
             If s.Fill.Type = cdrFillType.cdrUniformFill Then
                 themeColor.CopyAssign(s.Fill.UniformColor)
                 themeColor.ConvertToRGB()
@@ -175,6 +176,7 @@ hell:
             Dim x As Double
             Dim y As Double
             res = Not app.ActiveDocument.GetUserClick(x, y, mShift) = 0
+            If res Then GoTo hell
             app.Optimization = True
             app.EventsEnabled = False
             Me.Cursor = Cursors.WaitCursor
@@ -191,7 +193,7 @@ hell:
                 For Each cs In s.Shapes
                     cw = cs.SizeWidth
                     If cw < minwidth Then minwidth = cw
-                    myProgressBar.Value = 1
+                    myProgressBar.Value = i + 1
                     i += 1
                 Next
                 Dim [cstr] As String = l.Language.GetString(c.sObject) & minwidth & ")"
@@ -232,6 +234,7 @@ hell:
             Dim y As Double
             Dim res As Boolean
             res = Not app.ActiveDocument.GetUserClick(x, y, mShift) = 0
+            If res Then GoTo hell
             app.Optimization = True
             app.EventsEnabled = False
             Me.Cursor = Cursors.WaitCursor

@@ -75,14 +75,14 @@ Partial Public Class frmMain
             End With
         End If
 bye:
-        If CorelApp.Documents.Count < 1 Then
+        If CorelApp.Documents.Count > 0 Then
             CorelApp.ActiveDocument.EndCommandGroup()
         End If
         Cursor = System.Windows.Forms.Cursors.Default
         CorelApp.Optimization = False
         CorelApp.EventsEnabled = True
 
-        If CorelApp.Documents.Count < 1 Then
+        If CorelApp.Documents.Count > 0 Then
             CorelApp.ActiveWindow.Refresh()
         End If
         CorelApp.Application.Refresh()
@@ -101,14 +101,14 @@ bye:
             End With
         End If
 bye:
-        If CorelApp.Documents.Count < 1 Then
+        If CorelApp.Documents.Count > 0 Then
             CorelApp.ActiveDocument.EndCommandGroup()
         End If
         Cursor = System.Windows.Forms.Cursors.Default
         CorelApp.Optimization = False
         CorelApp.EventsEnabled = True
 
-        If CorelApp.Documents.Count < 1 Then
+        If CorelApp.Documents.Count > 0 Then
             CorelApp.ActiveWindow.Refresh()
         End If
         CorelApp.Application.Refresh()
@@ -169,9 +169,11 @@ bye:
                 prog.Value = 0
             End If
         End If
-' This cleanup runs both after normal completion and after any error, via On Error GoTo.
+' This cleanup runs both after normal completion and after any error, via On Error GoTo; an
+' error is shown first.
 bye:
-        If CorelApp.Documents.Count < 1 Then
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Exclamation)
+        If CorelApp.Documents.Count > 0 Then
             CorelApp.ActiveDocument.EndCommandGroup()
         End If
         Cursor = System.Windows.Forms.Cursors.Default
@@ -179,7 +181,7 @@ bye:
         CorelApp.Optimization = False
         CorelApp.EventsEnabled = True
 
-        If CorelApp.Documents.Count < 1 Then
+        If CorelApp.Documents.Count > 0 Then
             CorelApp.ActiveWindow.Refresh()
         End If
         CorelApp.Application.Refresh()
@@ -297,7 +299,7 @@ bye:
             End If
         End If
 ByeBye:
-        If CorelApp.Documents.Count < 1 Then
+        If CorelApp.Documents.Count > 0 Then
             CorelApp.ActiveDocument.EndCommandGroup()
         End If
         Cursor = System.Windows.Forms.Cursors.Default
@@ -305,7 +307,7 @@ ByeBye:
         CorelApp.Optimization = False
         CorelApp.EventsEnabled = True
 
-        If CorelApp.Documents.Count < 1 Then
+        If CorelApp.Documents.Count > 0 Then
             CorelApp.ActiveWindow.Refresh()
         End If
         CorelApp.Application.Refresh()

@@ -142,7 +142,9 @@ Err_Routine:
         If e.Index <> -1 Then
             e.Graphics.DrawImage(ImageList1.Images(e.Index), e.Bounds.Left + 3, e.Bounds.Top + 1)
             ' The text starts 20 pixels in, to the right of the image drawn at 3 pixels.
-            e.Graphics.DrawString(cmbFirstLetter.Items(e.Index).ToString(), e.Font, New SolidBrush(e.ForeColor), New RectangleF(e.Bounds.X + 20, e.Bounds.Y + 3, e.Bounds.Width, e.Bounds.Height))
+            Using textBrush As New SolidBrush(e.ForeColor)
+                e.Graphics.DrawString(cmbFirstLetter.Items(e.Index).ToString(), e.Font, textBrush, New RectangleF(e.Bounds.X + 20, e.Bounds.Y + 3, e.Bounds.Width, e.Bounds.Height))
+            End Using
             e.DrawFocusRectangle()
         End If
     End Sub

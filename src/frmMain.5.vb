@@ -282,9 +282,8 @@ Partial Public Class frmMain
                 c = Me.lg.BackColor
                 For er = 1 To 4
                     ' Each of the four corner nodes of the half-size rectangle gets a dot. For
-                    ' 40x20 at the origin these are the corners of 10,5 to 30,15. The radius here
-                    ' is t1, not t1 / 2.
-                    xx(er) = Globals.CorelApp.ActiveLayer.CreateEllipse2(rа.Curve.Nodes(er).PositionX, rа.Curve.Nodes(er).PositionY, t1, 0, , , 0)
+                    ' 40x20 at the origin these are the corners of 10,5 to 30,15.
+                    xx(er) = Globals.CorelApp.ActiveLayer.CreateEllipse2(rа.Curve.Nodes(er).PositionX, rа.Curve.Nodes(er).PositionY, t1 / 2, 0, , , 0)
                     xx(er).Fill.UniformColor.RGBAssign(c.R, c.G, c.B)
                     If c.R < 255 And c.G < 255 And c.B < 255 Then xx(er).Outline.SetNoOutline()
                 Next er

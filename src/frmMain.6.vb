@@ -33,8 +33,8 @@ Partial Public Class frmMain
         Else
 
             cdrApplication.ActiveDocument.Unit = m_Options.unit
-            ' Any failure jumps to cleanup, so Optimization and EventsEnabled are switched back on
-            ' even after an error.
+            ' Any failure jumps to cleanup, which shows it, so Optimization and EventsEnabled are
+            ' switched back on even after an error.
             On Error GoTo cleanup
             ' All edits are grouped under one name so a single undo step can revert the whole run.
             cdrApplication.ActiveDocument.BeginCommandGroup("Add Cutter Line")
@@ -62,6 +62,8 @@ Partial Public Class frmMain
                 Dim yClicked As Double
                 Dim shiftState As Long
                 returnValue = cdrApplication.ActiveDocument.GetUserClick(xClicked, yClicked, shiftState, 10, False, cdrCursorShape.cdrCursorPickNone)
+                ' A non-zero result (Escape or the time-out) means nothing was clicked.
+                If returnValue Then GoTo cleanup
                 Dim s2 As cdrShape
                 s2 = cdrApplication.ActivePage.SelectShapesAtPoint(xClicked, yClicked, False, -1.0)
                 If cdrApplication.ActiveShape Is Nothing Then
@@ -224,7 +226,8 @@ Partial Public Class frmMain
 
 ' Reached on success and on any error.
 cleanup:
-        If cdrApplication.Documents.Count < 1 Then
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Exclamation)
+        If cdrApplication.Documents.Count > 0 Then
             cdrApplication.ActiveDocument.EndCommandGroup()
         End If
         proggi.Value = 0
@@ -235,7 +238,7 @@ cleanup:
         cdrApplication.EventsEnabled = True
 
 
-        If cdrApplication.Documents.Count < 1 Then
+        If cdrApplication.Documents.Count > 0 Then
 
             cdrApplication.ActiveWindow.Refresh()
         End If
@@ -324,6 +327,7 @@ cleanup:
                             sndshp.CreateSelection()
                             res.RemoveFromSelection()
                             If cdrApplication.ActiveShape.Curve.SubPaths(1).IsPointInside(n.PositionX, n.PositionY) Then
+                                sr.Remove(sr.Count)
                                 res.Delete()
                                 Exit For
                             End If
@@ -355,6 +359,7 @@ cleanup:
                                 sndshp.CreateSelection()
                                 res.RemoveFromSelection()
                                 If cdrApplication.ActiveShape.Curve.SubPaths(1).IsPointInside(n.PositionX, n.PositionY) Then
+                                    sr.Remove(sr.Count)
                                     res.Delete()
                                     Exit For
                                 End If
@@ -411,10 +416,10 @@ cleanup:
         ' Failures go to cleanup, so Optimization is always switched back off.
         On Error GoTo cleanup
         cdrApplication.Optimization = True
-        cdrApplication.ActiveDocument.Undo(0)
+        cdrApplication.ActiveDocument.Undo(1)
 cleanup:
         cdrApplication.Optimization = False
-        If cdrApplication.Documents.Count < 1 Then
+        If cdrApplication.Documents.Count > 0 Then
             cdrApplication.ActiveWindow.Refresh()
         End If
         cdrApplication.Application.Refresh()

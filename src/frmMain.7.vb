@@ -296,14 +296,14 @@ Partial Public Class frmMain
         End If
 
 sortie:
-        If cdrApp.Documents.Count < 1 Then cdrApp.ActiveDocument.EndCommandGroup()
+        If cdrApp.Documents.Count > 0 Then cdrApp.ActiveDocument.EndCommandGroup()
         prgrsBar.Value = 0
         frmProg.Hide()
         Cursor = Cursors.Default
         cdrApp.Clipboard.Clear()
         cdrApp.Optimization = False
         cdrApp.EventsEnabled = True
-        If cdrApp.Documents.Count < 1 Then cdrApp.ActiveWindow.Refresh()
+        If cdrApp.Documents.Count > 0 Then cdrApp.ActiveWindow.Refresh()
         cdrApp.Application.Refresh()
         cdrApp.Windows.Refresh()
         Me.Refresh()
@@ -317,10 +317,10 @@ sortie:
 
         On Error GoTo sortie
         cdrApp.Optimization = True
-        cdrApp.ActiveDocument.Undo(0)
+        cdrApp.ActiveDocument.Undo(1)
 sortie:
         cdrApp.Optimization = False
-        If cdrApp.Documents.Count < 1 Then cdrApp.ActiveWindow.Refresh()
+        If cdrApp.Documents.Count > 0 Then cdrApp.ActiveWindow.Refresh()
         cdrApp.Application.Refresh()
         cdrApp.Windows.Refresh()
     End Sub

@@ -126,6 +126,8 @@ Partial Public Class frmMain
 
             Dim shiftState As Long
             userClicked = CorelApplication.ActiveDocument.GetUserClick(clickX, clickY, shiftState)
+            ' A non-zero result (Escape or the time-out) means nothing was clicked.
+            If userClicked Then GoTo L1
             Dim pickedShape As Shape
 
             ' When several shapes lie under the click, they are grouped so OriginalImage is a
@@ -366,6 +368,7 @@ Partial Public Class frmMain
 ' This point is reached after success, after a rejected selection and after any runtime error. The
 ' steps below therefore run in every case.
 L1:
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Exclamation)
         Dim helperShapes As ShapeRange
 
         helperShapes = CorelApplication.ActiveDocument.ActivePage.Shapes.FindShapes(DecryptString(1016472113))
@@ -373,7 +376,7 @@ L1:
 
         If helperShapes.Count > 0 Then helperShapes.Delete()
 
-        If CorelApplication.Documents.Count < 1 Then
+        If CorelApplication.Documents.Count > 0 Then
             CorelApplication.ActiveDocument.EndCommandGroup()
         End If
 
@@ -386,7 +389,7 @@ L1:
         CorelApplication.Optimization = False
         CorelApplication.EventsEnabled = True
 
-        If CorelApplication.Documents.Count < 1 Then CorelApplication.ActiveWindow.Refresh()
+        If CorelApplication.Documents.Count > 0 Then CorelApplication.ActiveWindow.Refresh()
 
         CorelApplication.Application.Refresh()
 
@@ -401,13 +404,13 @@ L1:
 
         CorelApplication.Optimization = True
 
-        CorelApplication.ActiveDocument.Undo(0)
+        CorelApplication.ActiveDocument.Undo(1)
 
 
 L0:
         CorelApplication.Optimization = False
 
-        If CorelApplication.Documents.Count < 1 Then CorelApplication.ActiveWindow.Refresh()
+        If CorelApplication.Documents.Count > 0 Then CorelApplication.ActiveWindow.Refresh()
 
         CorelApplication.Application.Refresh()
 

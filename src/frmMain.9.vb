@@ -65,7 +65,6 @@ Partial Public Class frmMain
         dblDens = Convert.ToDouble(numDensity.Value)
         dblCont = Convert.ToDouble(LEDTrace_num_Contour.Value)
 
-        CorelDRAW.ActiveDocument.BeginCommandGroup("Working...")
         Dim TC As New Core.Color
         If rb_LogoTrace_io_Davor.Checked AndAlso rb_LogoTrace_Linear_Variable.Checked Then
             If shObj.Fill.Type = Core.cdrFillType.cdrUniformFill Then
@@ -268,7 +267,7 @@ CleanUp:
         On Error GoTo EndOnError
         CorelDRAW.Optimization = True
 
-        CorelDRAW.ActiveDocument.Undo(0)
+        CorelDRAW.ActiveDocument.Undo(1)
 
 EndOnError:
         ' This is reached on success and on error alike, so optimization is always switched back
@@ -352,9 +351,9 @@ EndOnError:
         ' the bitmap size stays bounded.
         If shW * shH < 900 Then
             bitmap = shNewObj.ConvertToBitmap(24, False, False, True, 200, Core.cdrAntiAliasingType.cdrNoAntiAliasing, False, False, False, 95)
-        ElseIf shW * shH > 900 And shW * shH < 90000 Then
+        ElseIf shW * shH >= 900 And shW * shH < 90000 Then
             bitmap = shNewObj.ConvertToBitmap(24, False, False, True, 96, Core.cdrAntiAliasingType.cdrNoAntiAliasing, False, False, False, 95)
-        ElseIf shW * shH > 90000 And shW * shH < 1000000 Then
+        ElseIf shW * shH >= 90000 And shW * shH < 1000000 Then
             bitmap = shNewObj.ConvertToBitmap(24, False, False, True, 36, Core.cdrAntiAliasingType.cdrNoAntiAliasing, False, False, False, 95)
         Else
             bitmap = shNewObj.ConvertToBitmap(24, False, False, True, 10, Core.cdrAntiAliasingType.cdrNoAntiAliasing, False, False, False, 95)
@@ -406,7 +405,7 @@ EndOnError:
 
         srun = CorelDRAW.ActiveSelectionRange
 
-        shTextRun = srun.Shapes.FindShapes(Nothing, Core.cdrShapeType.cdrNoShape, , "JS9999")
+        shTextRun = srun.Shapes.FindShapes("JS9999", Core.cdrShapeType.cdrNoShape)
 
         ' The process continues only if the selection holds a shape named JS9999.
         If shTextRun.Shapes.Count = 0 Then

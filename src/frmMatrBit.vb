@@ -72,7 +72,7 @@ Public Class frmMatrBit
                     strUnit = "cm"
                     dblTickUnit = 0.1
                 ElseIf docUnit = CorelDRAW.cdrUnit.cdrMeter Then
-                    strUnit = "mm"
+                    strUnit = "m"
                     dblTickUnit = 0.001
                 ElseIf docUnit = CorelDRAW.cdrUnit.cdrInch Then
                     strUnit = "inch"
@@ -81,7 +81,7 @@ Public Class frmMatrBit
                     strUnit = "ft"
                     dblTickUnit = 0.004
                 ElseIf docUnit = CorelDRAW.cdrUnit.cdrYard Then
-                    strUnit = "px"
+                    strUnit = "yd"
                     dblTickUnit = 0.001
                 Else
                     strUnit = "мм"
@@ -246,11 +246,10 @@ L0:
                 clickPY = cdr.ActiveDocument.ToUnits(objHeight, CorelDRAW.cdrUnit.cdrMillimeter)
                 Label4.Text = Math.Round(clickPX, 3) & " " & strUnit & " х " & Math.Round(clickPY, 3) & " " & strUnit
                 isObjCreated = True
-                ' dragging records whether the template uses a fountain fill. Other fill types
-                ' leave the previous value unchanged.
+                ' dragging records whether the template uses a fountain fill.
                 If outShape.Fill.Type = CorelDRAW.cdrFillType.cdrFountainFill Then
                     dragging = True
-                ElseIf outShape.Fill.Type = CorelDRAW.cdrFillType.cdrUniformFill Then
+                Else
                     dragging = False
                 End If
             End If
@@ -302,9 +301,10 @@ L0:
     End Sub
 
     Private Sub Button4_Click(sender As System.Object, e As System.EventArgs) Handles Button4.Click
-        ' Re-exports the selection with the current colour count, then reapplies greyscale if it
-        ' is checked.
-        frmMatrBit_Load(Me.AcceptButton, Me.AcceptButton)
+        ' Re-exports the selection the dialog opened with, at the current colour count, then
+        ' reapplies greyscale if it is checked; the layout and the picked template stay.
+        selg.CreateSelection()
+        Check()
         CheckBox2_CheckedChanged(Me.AcceptButton, e)
     End Sub
 
@@ -401,7 +401,7 @@ L0:
                 ' placed from it.
                 x1 = (selgw - aw) / 2
                 x3 = (gridWidth - bo) / 2
-                r = bo / (rol - 1)
+                r = bo / Math.Max(rol - 1, 1)
                 If x3 < 0 Then
                     x3 = 0
                 End If
@@ -417,18 +417,18 @@ L0:
                     ' scale (gridWidth / selgw) for both axes because gridHeight was derived from
                     ' the same ratio.
                     bh = aH * 180 / selgw
-                    s = bh / (roll - 1)
+                    s = bh / Math.Max(roll - 1, 1)
                 End If
                 If ComboBox1.SelectedIndex = 1 Then
-                    ' Chosen so that (pixHeight + editH) - a = (pixHeight + editW) * √3/2. With a
+                    ' Chosen so that (pixHeight + editH) - a = (pixWident + editW) * √3/2. With a
                     ' horizontal pitch of 10 mm, rows sit 8.66 mm apart and each odd row nests
                     ' into the gaps of the rows around it.
-                    a = (pixHeight + editH) - (pixHeight + editW) * Math.Tan(pix) / 2
+                    a = (pixHeight + editH) - (pixWident + editW) * Math.Tan(pix) / 2
                     roll = Fix((selgh - pixHeight) / ((pixHeight + editH) - a)) + 1
                     'Размер по вертикали
                     aH = ((pixHeight + editH) - a) * (roll - 1)
                     bh = aH * 180 / selgw
-                    s = bh / (roll - 1)
+                    s = bh / Math.Max(roll - 1, 1)
                 End If
 
                 ' Vertical centring, done in the same way as x1 and x3.
@@ -609,7 +609,8 @@ L0:
             End If
         End If
 L0:
-        If cdr.Documents.Count < 1 Then
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Exclamation)
+        If cdr.Documents.Count > 0 Then
             cdr.ActiveDocument.EndCommandGroup()
         End If
         pBar.Value = 0
@@ -620,7 +621,7 @@ L0:
 
         cdr.Optimization = False
         cdr.EventsEnabled = True
-        If cdr.Documents.Count < 1 Then
+        If cdr.Documents.Count > 0 Then
             cdr.ActiveWindow.Refresh()
         End If
 

@@ -7,13 +7,12 @@ Imports System.Runtime.InteropServices
 <ProgId("CorelDRAW.Application")>
 Public Class Application
     Private ReadOnly mDoc As New Document
+    Private ReadOnly mWindow As New Window
 
     Public Property Optimization As Boolean
     Public Property EventsEnabled As Boolean = True
     Public Property Visible As Boolean = True
-    Public ReadOnly Property ActiveWindow As New Window
     Public ReadOnly Property Windows As New WindowList
-    Public ReadOnly Property Documents As New Documents
     Public ReadOnly Property Clipboard As New Clipboard
 
     Public ReadOnly Property Application As Application
@@ -22,40 +21,54 @@ Public Class Application
         End Get
     End Property
 
+    ''' <summary>The open document; Nothing once it is closed, as are the window, page, layer and selection.</summary>
     Public ReadOnly Property ActiveDocument As Document
         Get
-            Return mDoc
+            Return If(mDoc.Closed, Nothing, mDoc)
+        End Get
+    End Property
+
+    Public ReadOnly Property Documents As Documents
+        Get
+            Return New Documents(If(mDoc.Closed, 0, 1))
+        End Get
+    End Property
+
+    Public ReadOnly Property ActiveWindow As Window
+        Get
+            Return If(mDoc.Closed, Nothing, mWindow)
         End Get
     End Property
 
     Public ReadOnly Property ActivePage As Page
         Get
-            Return mDoc.Page
+            Return ActiveDocument?.Page
         End Get
     End Property
 
     Public ReadOnly Property ActiveLayer As Layer
         Get
-            Return mDoc.Layer
+            Return ActiveDocument?.Layer
         End Get
     End Property
 
     ''' <summary>The shape selected last; Nothing with no selection.</summary>
     Public ReadOnly Property ActiveShape As Shape
         Get
-            Return mDoc.Selection.LastOrDefault()
+            Return ActiveDocument?.Selection.LastOrDefault()
         End Get
     End Property
 
     ''' <summary>A selection shape whose Shapes are the selected shapes.</summary>
     Public ReadOnly Property ActiveSelection As Shape
         Get
-            Return mDoc.SelectionShape()
+            Return ActiveDocument?.SelectionShape()
         End Get
     End Property
 
     Public ReadOnly Property ActiveSelectionRange As ShapeRange
         Get
+            If mDoc.Closed Then Return Nothing
             Dim r As New ShapeRange
             r.Items.AddRange(mDoc.Selection)
             Return r

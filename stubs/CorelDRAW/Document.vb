@@ -10,6 +10,7 @@ Public Class Document
     Friend ReadOnly Selection As New List(Of Shape)
     Private ReadOnly mClicks As New Queue(Of PointD)
     Private ReadOnly mUndo As New Stack(Of List(Of Shape))
+    Private mOpenGroups As Integer
 
     Public Property Name As String = "Graphic1"
     ''' <summary>The unit every coordinate and size is read and written in.</summary>
@@ -17,6 +18,7 @@ Public Class Document
     ''' <summary>The point of a shape's box that GetPosition, SetPosition and SetSize work from.</summary>
     Public Property ReferencePoint As cdrReferencePoint = cdrReferencePoint.cdrBottomLeft
     Public ReadOnly Property Rulers As New Rulers
+    Friend Closed As Boolean
 
     Friend Sub New()
         Page = New Page(Me)
@@ -124,9 +126,17 @@ Public Class Document
     End Function
 #End Region
 
+    ''' <summary>Closes the document: the application has none open after it.</summary>
+    Public Sub Close()
+        Closed = True
+    End Sub
+
 #Region "Command groups and undo"
-    ''' <summary>Records the drawing as it is now, to be restored by Undo.</summary>
+    ''' <summary>Records the drawing as it is now, to be restored by Undo. A group begun while one is
+    ''' open (not yet ended) is part of it: Undo then reverts both.</summary>
     Public Sub BeginCommandGroup(Optional ByVal CommandName As String = "")
+        mOpenGroups += 1
+        If mOpenGroups > 1 Then Return
         Dim saved As New List(Of Shape)
         For Each s In Layer.Items
             saved.Add(s.Clone())
@@ -135,11 +145,15 @@ Public Class Document
     End Sub
 
     Public Sub EndCommandGroup()
+        If mOpenGroups > 0 Then mOpenGroups -= 1
     End Sub
 
-    ''' <summary>Puts back the drawing as the last command group found it.</summary>
+    ''' <summary>Puts back the drawing as the command group Levels back found it (0: nothing).</summary>
     Public Sub Undo(Optional ByVal Levels As Integer = 1)
-        If mUndo.Count = 0 Then Return
+        If mUndo.Count = 0 OrElse Levels < 1 Then Return
+        For i = 2 To Math.Min(Levels, mUndo.Count)
+            mUndo.Pop()
+        Next
         Selection.Clear()
         Layer.Items.Clear()
         For Each s In mUndo.Pop()
@@ -296,11 +310,11 @@ Public Class WindowList
 End Class
 
 Public Class Documents
+    Friend Sub New(ByVal count As Integer)
+        Me.Count = count
+    End Sub
+
     Public ReadOnly Property Count As Integer
-        Get
-            Return 1
-        End Get
-    End Property
 End Class
 
 Public Class Clipboard

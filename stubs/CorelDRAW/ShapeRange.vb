@@ -111,6 +111,10 @@ Public Class ShapeRange
         End Get
     End Property
 
+    Public Sub Remove(ByVal Index As Integer)
+        Items.RemoveAt(Index - 1)
+    End Sub
+
     ''' <summary>Adds a shape, or a selection's members.</summary>
     Public Sub Add(ByVal Shape As Shape)
         If Shape Is Nothing Then Return

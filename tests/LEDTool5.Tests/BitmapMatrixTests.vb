@@ -35,6 +35,9 @@ Public Class BitmapMatrixTests
 
             f.cdrButtonUndo.PerformClick()
             Assert.Equal(1, CorelApp.ActivePage.Shapes.Count)
+            ' Run twice, undo once: only the second run goes.
+            RunTwiceUndoOnce(f.cdrButtonRun, f.cdrButtonUndo)
+            Assert.Equal(28, CorelApp.ActivePage.Shapes.Count)
         Finally
             f.Dispose()
         End Try
@@ -107,6 +110,10 @@ Public Class BitmapMatrixTests
             Dim shown = Answer(Sub() f.cdrButtonRun.PerformClick())
             Assert.Equal({"Sorry, this script works with only one object at time and not group, work on this group"}, shown)
             Assert.Equal(1, CorelApp.ActivePage.Shapes.Count)
+            ' With no document open there is nothing to run on or to undo.
+            CorelApp.ActiveDocument.Close()
+            Assert.Equal({"No shape selected"}, Answer(Sub() f.cdrButtonRun.PerformClick()))
+            Assert.Empty(Answer(Sub() f.cdrButtonUndo.PerformClick()))
         Finally
             f.Dispose()
         End Try

@@ -123,7 +123,7 @@ Public Class ColourToolTests
             Next
             Dim bare = Rect("LED", 0, 0, 5, 5, -1)
             CorelApp.ActiveDocument.QueueUserClick(2, 2)
-            Assert.Equal({"The picked object has no fill."}, Answer(Sub() f.SelectSameColor.PerformClick()))
+            Assert.Equal({"The picked object has no uniform fill."}, Answer(Sub() f.SelectSameColor.PerformClick()))
             Assert.False(CorelApp.Optimization)
         Finally
             f.Dispose()

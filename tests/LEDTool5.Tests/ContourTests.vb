@@ -38,6 +38,10 @@ Public Class ContourTests
 
             f.undoButtonv12.PerformClick()
             Assert.Equal(1, CorelApp.ActivePage.Shapes.Count)
+            ' Run twice, undo once: only the second run goes.
+            f.copiesNud.Value = 1
+            RunTwiceUndoOnce(f.DoneButtonv12, f.undoButtonv12)
+            Assert.Equal(1 + 31, CorelApp.ActivePage.Shapes.Count)
         Finally
             f.Dispose()
         End Try
@@ -81,6 +85,9 @@ Public Class ContourTests
             CorelApp.ActiveSelection.Group()
             Assert.Equal({"1016471833"}, Answer(Sub() f.DoneButtonv12.PerformClick()))
             Assert.Equal(1, CorelApp.ActivePage.Shapes.Count)
+            ' With no document open there is nothing to undo.
+            CorelApp.ActiveDocument.Close()
+            Assert.Empty(Answer(Sub() f.undoButtonv12.PerformClick()))
         Finally
             f.Dispose()
         End Try

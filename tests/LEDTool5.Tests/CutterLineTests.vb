@@ -24,6 +24,9 @@ Public Class CutterLineTests
             Assert.Equal(Enumerable.Range(0, 13).Select(Function(k) 5 + k * 7.5), copies.Select(Function(c) c(0)).Distinct().OrderBy(Function(x) x))
             Assert.Empty(Answer(Sub() f.cmdUndo.PerformClick()))
             Assert.Equal(1, CorelApp.ActivePage.Shapes.Count)
+            ' Run twice, undo once: only the second run goes.
+            RunTwiceUndoOnce(f.cmdAddCutLine, f.cmdUndo)
+            Assert.Equal(40, CorelApp.ActivePage.Shapes.Count)
         Finally
             f.Dispose()
         End Try
@@ -42,6 +45,10 @@ Public Class CutterLineTests
             CorelApp.ActiveShape.ConvertToBitmap()
             Assert.Equal({"Bitmap shapes are not supported, please trace first."}, Answer(Sub() f.cmdAddCutLine.PerformClick()))
             Assert.Equal(1, CorelApp.ActivePage.Shapes.Count)
+            ' With no document open there is nothing to run on or to undo.
+            CorelApp.ActiveDocument.Close()
+            Assert.Equal({"No shape selected."}, Answer(Sub() f.cmdAddCutLine.PerformClick()))
+            Assert.Empty(Answer(Sub() f.cmdUndo.PerformClick()))
         Finally
             f.Dispose()
         End Try

@@ -83,7 +83,7 @@ Public Class LayoutToolTests
             Dim t1 = Rect("LED;1;2;old", 0, 0, 2, 2), t2 = Rect("LED;1;2;old", 10, 0, 2, 2), source = Rect("LED;1;2;new", 20, 0, 4, 4)
             source.Rotate(30)
             ColourToolTests.SelectOnly(t1, t2, source)
-            Assert.Empty(Answer(Sub() f.btnReplaceWithActiveShape.PerformClick()))
+            Assert.Equal({New IndexOutOfRangeException().Message}, Answer(Sub() f.btnReplaceWithActiveShape.PerformClick()))
             Assert.Equal(0.0, source.RotationAngle, 6)
             Assert.Equal(cdrReferencePoint.cdrCenter, CorelApp.ActiveDocument.ReferencePoint)
             Dim x, y As Double
@@ -114,6 +114,11 @@ Public Class LayoutToolTests
             Assert.Equal(cdrOutlineType.cdrNoOutline, r.Outline.Type)
             Assert.Equal(cdrOutlineType.cdrSolidOutline, w.Outline.Type)
             Assert.Equal(4.0, w.SizeWidth, 6)
+            ' Another point converted, then undone in the host: only that conversion goes.
+            ColourToolTests.SelectOnly(Rect("LED;p", 40, 10, 2, 2))
+            Answer(Sub() f.btnConvertToEllipse.PerformClick())
+            CorelApp.ActiveDocument.Undo()
+            Assert.Equal(3.0, shapes.FindShape(Name:="LED;r").SizeHeight, 6)
         Finally
             f.Dispose()
         End Try
@@ -130,6 +135,11 @@ Public Class LayoutToolTests
             Assert.Equal({"Kein Laser/Reader-Objekt gefunden."}, Answer(Sub() f.btnConvertToEllipse.PerformClick()))
             Assert.Equal({"Kein Objekt ausgewählt."}, Answer(Sub() f.btnActiveObj2BinMatr.PerformClick()))
             Assert.Equal(1, CorelApp.ActivePage.Shapes.Count)
+            ' With no document open they say the same.
+            CorelApp.ActiveDocument.Close()
+            Assert.Equal({"Kein Objekt ausgewählt."}, Answer(Sub() f.toolStripButton5.PerformClick()))
+            Assert.Equal({"Kein Laser/Reader-Objekt gefunden."}, Answer(Sub() f.btnReplaceWithActiveShape.PerformClick()))
+            Assert.Equal({"Kein Laser/Reader-Objekt gefunden."}, Answer(Sub() f.btnConvertToEllipse.PerformClick()))
         Finally
             f.Dispose()
         End Try

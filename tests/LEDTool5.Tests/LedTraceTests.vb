@@ -26,6 +26,9 @@ Public Class LedTraceTests
             Assert.Equal(5, CorelApp.ActivePage.Shapes(2).SizeWidth, 6)
             f.LEDTrace_CmdUndo.PerformClick()
             Assert.Equal(1, CorelApp.ActivePage.Shapes.Count)
+            ' Run twice, undo once: only the second run goes.
+            RunTwiceUndoOnce(f.cmdHalfTone, f.LEDTrace_CmdUndo)
+            Assert.Equal(1 + 18, CorelApp.ActivePage.Shapes.Count)
         Finally
             f.Dispose()
         End Try

@@ -69,6 +69,11 @@ Public Class RasterMatrixTests
             Assert.All(left, Sub(c) Assert.Equal("255,0,0", c))
             Assert.All(right, Sub(c) Assert.Equal("0,0,255", c))
             Assert.Equal(101, CorelApp.ActivePage.Shapes.Count)
+            ' The matrix is an undo step of its own: a later step undone leaves it.
+            CorelApp.ActivePage.Shapes(2).CreateSelection()
+            Answer(Sub() f.btnConvertToEllipse.PerformClick())
+            CorelApp.ActiveDocument.Undo()
+            Assert.Equal(101, CorelApp.ActivePage.Shapes.Count)
         Finally
             f.Dispose()
         End Try
@@ -148,18 +153,54 @@ Public Class RasterMatrixTests
     Public Sub StaggeredRowsShiftEveryOtherRowByHalfAPitch()
         Dim f = StartMain()
         Try
+            ' A template 6 wide and 4 high at (400, 400).
+            CorelApp.ActiveLayer.CreateRectangle2(400, 400, 6, 4).Fill.UniformColor.RGBAssign(0, 0, 0)
             Drawing()
+            ' The layout and the picked template outlast a refresh of the preview.
             OnMatrBit(f, Sub(d)
                             d.ComboBox1.SelectedIndex = 1
-                            Build(d)
+                            CorelApp.ActiveDocument.QueueUserClick(403, 402)
+                            d.Button1.PerformClick()
+                            d.Button4.PerformClick()
+                            d.Button3.PerformClick()
                         End Sub)
             Dim boxes As List(Of Double()) = Nothing
             Copies(-10, 110, boxes)
             Dim rows = boxes.GroupBy(Function(b) Math.Round(b(1), 3)).OrderByDescending(Function(g) g.Key).ToList()
-            ' 11 rows, 5 * sin 60° apart, fit; unregistered, CInt(5.5) = 6 are built.
-            Assert.Equal(6, rows.Count)
-            Assert.Equal(5 * Math.Sqrt(3) / 2, rows(0).Key - rows(1).Key, 3)
-            Assert.Equal(2.5, rows(1).Min(Function(b) b(0)) - rows(0).Min(Function(b) b(0)), 3)
+            ' 9 rows, the pitch 6 times sin 60° apart, fit; unregistered, CInt(4.5) = 4 are built.
+            Assert.Equal(4, rows.Count)
+            Assert.Equal(6 * Math.Sqrt(3) / 2, rows(0).Key - rows(1).Key, 2)
+            Assert.Equal(3, rows(1).Min(Function(b) b(0)) - rows(0).Min(Function(b) b(0)), 3)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ATemplateWithoutFillPickedAfterAFountainOneTakesThePixelColoursInItsOutline()
+        Dim f = StartMain()
+        Try
+            CorelApp.ActiveLayer.CreateRectangle2(400, 400, 5, 5).Fill.Fountain.StartColor.RGBAssign(0, 255, 0)
+            CorelApp.ActiveLayer.CreateRectangle2(500, 500, 5, 5)
+            Drawing()
+            OnMatrBit(f, Sub(d)
+                            CorelApp.ActiveDocument.QueueUserClick(402, 402)
+                            d.Button1.PerformClick()
+                            CorelApp.ActiveDocument.QueueUserClick(500, 502)
+                            d.Button1.PerformClick()
+                            d.Button3.PerformClick()
+                        End Sub)
+            Dim copies As New List(Of Corel.Interop.CorelDRAW.Shape)
+            For Each s In CorelApp.ActivePage.Shapes
+                Dim x, y, w, h As Double
+                s.GetBoundingBox(x, y, w, h)
+                If x < 50 Then copies.Add(s)
+            Next
+            Assert.Equal(50, copies.Count)
+            Assert.All(copies, Sub(s)
+                                   Assert.Equal(Corel.Interop.CorelDRAW.cdrFillType.cdrNoFill, s.Fill.Type)
+                                   Assert.Equal(255, s.Outline.Color.RGBRed)
+                               End Sub)
         Finally
             f.Dispose()
         End Try
@@ -189,16 +230,15 @@ Public Class RasterMatrixTests
             ' frmMain opens no dialog without a selection.
             Assert.Equal({"Kein Objekt ausgewählt."}, OnMatrBit(f, Nothing))
             Drawing()
-            ' A click on the empty page picks nothing and leaves nothing selected, so exporting again
-            ' finds no selection; Button3 then has no template.
+            ' A click on the empty page picks nothing; refreshing exports the selection the dialog
+            ' opened with; Button3 then has no template.
             Dim shown = OnMatrBit(f, Sub(d)
                                         CorelApp.ActiveDocument.QueueUserClick(200, 200)
                                         d.Button1.PerformClick()
                                         d.Button4.PerformClick()
                                         d.Button3.PerformClick()
                                     End Sub)
-            Assert.Equal({"Создать растровую шкалу", "Object is not selected!", "Не выделен объект в CorelDraw",
-                          "Предварительно создайте объект на холсте!"}, shown)
+            Assert.Equal({"Создать растровую шкалу", "Object is not selected!", "Предварительно создайте объект на холсте!"}, shown)
         Finally
             f.Dispose()
         End Try

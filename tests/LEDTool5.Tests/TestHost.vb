@@ -77,6 +77,17 @@ Public Module TestHost
     End Function
 
     ''' <summary>
+    ''' Selects the page's first shape and presses run, twice, then presses undo once.
+    ''' </summary>
+    Public Sub RunTwiceUndoOnce(ByVal run As Button, ByVal undo As Button)
+        For i = 1 To 2
+            CorelApp.ActivePage.Shapes(1).CreateSelection()
+            Answer(Sub() run.PerformClick())
+        Next
+        undo.PerformClick()
+    End Sub
+
+    ''' <summary>
     ''' Runs open, which shows a dialog of type T, and runs work on that dialog from its own message
     ''' loop, then closes it; every other modal window is answered with OK. Returns the texts shown.
     ''' </summary>
