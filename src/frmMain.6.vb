@@ -24,6 +24,10 @@ Partial Public Class frmMain
     ''' crossing.
     ''' </summary>
     Private Sub cmdAddCutLine_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdAddCutLine.Click
+        ' Any failure jumps to cleanup, which shows it, so Optimization and EventsEnabled are
+        ' switched back on even after an error. On Error also clears an error left from an earlier
+        ' step, so a refused selection shows only its own message.
+        On Error GoTo cleanup
         If cdrApplication.ActiveShape Is Nothing Then
             MsgBox("No shape selected.", MsgBoxStyle.Exclamation)
         ElseIf cdrApplication.ActiveShape.Type = cdrShapeType.cdrGroupShape Then
@@ -33,9 +37,6 @@ Partial Public Class frmMain
         Else
 
             cdrApplication.ActiveDocument.Unit = m_Options.unit
-            ' Any failure jumps to cleanup, which shows it, so Optimization and EventsEnabled are
-            ' switched back on even after an error.
-            On Error GoTo cleanup
             ' All edits are grouped under one name so a single undo step can revert the whole run.
             cdrApplication.ActiveDocument.BeginCommandGroup("Add Cutter Line")
             cdrApplication.Optimization = True

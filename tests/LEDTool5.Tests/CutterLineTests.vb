@@ -36,6 +36,8 @@ Public Class CutterLineTests
     Public Sub NothingSelectedAGroupOrABitmapIsRefused()
         Dim f = StartMain()
         Try
+            ' An error left in Err by an earlier step is not shown again.
+            Err.Number = 91
             Assert.Equal({"No shape selected."}, Answer(Sub() f.cmdAddCutLine.PerformClick()))
             CorelApp.ActiveLayer.CreateRectangle2(0, 0, 40, 40)
             CorelApp.ActiveLayer.CreateRectangle2(50, 0, 40, 40).AddToSelection()
