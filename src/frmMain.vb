@@ -33,7 +33,7 @@ Partial Public Class frmMain
     Private components As System.ComponentModel.IContainer
 
     ''' <summary>
-    ''' The host application under the name frmMain.4 and frmMain.9 use.
+    ''' The host application under the name the sign-letter and LED trace parts use.
     ''' </summary>
     Friend ReadOnly Property CorelDRAW As Corel.Interop.CorelDRAW.Application
         Get
