@@ -51,7 +51,7 @@ Public Module Globals
 
 #Region "Unit"
     ''' <summary>
-    ''' The working unit, taken by Form1_Load from the document's rulers. Every other unit name
+    ''' The working unit, taken by frmMain_Load from the document's rulers. Every other unit name
     ''' reads this value.
     ''' </summary>
     Public UnitBackup As cdrUnit = cdrUnit.cdrMillimeter

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The info popup of the LED trace panel; LEDTrace_Info_after_Clic shows it under its label.
+''' The info popup of the LED trace panel; LEDTrace_Info_Click shows it under its label.
 ''' </summary>
 Public Class LEDTrace_gb_krumme_Aktion
     Inherits PopupForm

@@ -259,15 +259,15 @@ hell:
                 w = s.OriginalWidth
                 h = s.OriginalHeight
             End If
-            Dim sInSameSeize As New ShapeRange
+            Dim sInSameSize As New ShapeRange
             For Each csx As Shape In .Shapes
                 ' Original sizes must match exactly. A shape whose size differs by any rounding
                 ' amount is not selected.
                 If csx.OriginalWidth = w And csx.OriginalHeight = h Then
-                    sInSameSeize.Add(csx)
+                    sInSameSize.Add(csx)
                 End If
             Next
-            sInSameSeize.CreateSelection()
+            sInSameSize.CreateSelection()
         End With
 hell:
         If app.Documents.Count > 0 Then app.ActiveDocument.EndCommandGroup()

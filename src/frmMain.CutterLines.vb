@@ -52,7 +52,7 @@ Partial Public Class frmMain
             Dim shptocut As cdrShape
 
             If chkSanding.Checked = False Then
-                Cut_Shape2()
+                MakeCutter()
                 shptocut = cdrApplication.ActiveShape
             Else    'We are sanding
                 '--------------------------------------
@@ -272,7 +272,7 @@ cleanup:
         Dim sxcap As cdrShape
 
         For Each scap In ssc.Curve.SubPaths
-            subLength = CType(scap.Length, Double)
+            subLength = scap.Length
             NumberofPoints = CInt(Fix(subLength / (width + bwidth)))
 
             ' On a closed path, offset 1 lands on offset 0, so the last index is dropped to avoid
@@ -432,7 +432,7 @@ cleanup:
     ''' Makes the cutter: one LED module as the LED module panel sets it, drawn at the origin and
     ''' left as the active shape.
     ''' </summary>
-    Private Sub Cut_Shape2()
+    Private Sub MakeCutter()
         DrawLedShape()
     End Sub
 

@@ -9,7 +9,7 @@ Partial Public Class frmMain
     Private pbars As Form
     Private prog As ProgressBar
     ''' <summary>
-    ''' The width factor that Form1_Load computes into SignLetterEntry (window width / 404).
+    ''' The width factor that frmMain_Load computes into SignLetterEntry (window width / 404).
     ''' </summary>
     ReadOnly Property width_factor As Int16
         Get

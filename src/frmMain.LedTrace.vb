@@ -291,7 +291,7 @@ EndOnError:
 
         Dim g1 As Core.Shape, g2 As Core.Shape, g3 As Core.Shape, g4 As Core.Shape, Sp As Core.SubPath
         Dim iY As Double, iX As Double, iW As Double, iH As Double
-        Dim f As Single, sTemp As Single, abc As Single
+        Dim shortest As Single, chordLength As Single, contourWidth As Single
 
         shObj.GetBoundingBox(iX, iY, iW, iH)
         ' Both lines pass through the bounding box centre and reach 1 mm past each edge, so they
@@ -304,28 +304,28 @@ EndOnError:
         g1 = CorelDRAW.ActiveSelection.Combine
         g2 = g1.Intersect(shObj, False, True)
         ' The start value only needs to exceed any real chord length. If Intersect leaves no
-        ' sub-paths, abc stays 0.
-        f = 1000000
+        ' sub-paths, contourWidth stays 0.
+        shortest = 1000000
         For Each Sp In g2.Curve.SubPaths
-            sTemp = Sp.Length
-            If sTemp < f Then
+            chordLength = Sp.Length
+            If chordLength < shortest Then
                 ' Integer division converts the length to a whole number first. Example: a
                 ' shortest chord of 25 mm gives 25 \ 2 - 3 = 9 mm; anything under 8 mm ends at 0,
                 ' which makes the contour step in cmdHalfTone_Click skip itself.
-                f = sTemp
+                shortest = chordLength
             End If
-            abc = f
+            contourWidth = shortest
         Next
         g2.Delete()
 
-        abc = abc \ 2 - 3
-        If abc <= 0 Then
-            abc = 0
+        contourWidth = contourWidth \ 2 - 3
+        If contourWidth <= 0 Then
+            contourWidth = 0
         End If
 
         CorelDRAW.ActiveDocument.Unit = iUnit
-        ' abc is in millimetres, so it is converted to the document unit just restored.
-        LEDTrace_num_Contour.Value = CorelDRAW.ActiveDocument.ToUnits(abc, Core.cdrUnit.cdrMillimeter)
+        ' contourWidth is in millimetres, so it is converted to the document unit just restored.
+        LEDTrace_num_Contour.Value = CorelDRAW.ActiveDocument.ToUnits(contourWidth, Core.cdrUnit.cdrMillimeter)
 
         shObj.CreateSelection()
     End Sub
@@ -393,7 +393,7 @@ EndOnError:
 
     End Sub
 
-    Private Sub LEDTrace_Wait_am_Mitte(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LEDTrace_btn_Wait_am_Mitte.Click
+    Private Sub LEDTrace_Count_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LEDTrace_btn_Wait_am_Mitte.Click
 
         If CorelDRAW.ActiveShape Is Nothing Then
             MsgBox("Please select a object before running this process", MsgBoxStyle.Exclamation)
@@ -415,7 +415,7 @@ EndOnError:
 
         Me.Cursor = Cursors.WaitCursor
 
-        ' The main form stays minimised while the countdown dialog is modal.
+        ' The main form stays minimised while the count dialog is modal.
         Me.WindowState = FormWindowState.Minimized
         My.Forms.frmCount.ShowDialog()
         Me.Cursor = Cursors.Default
@@ -427,7 +427,7 @@ EndOnError:
 
     End Sub
 
-    Private Sub LEDTrace_Info_after_Clic(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LEDTrace_lb_close.Click
+    Private Sub LEDTrace_Info_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LEDTrace_lb_close.Click
         LEDTrace_gb_krumme_Aktion.Show()
         Dim lw As Long
         lw = LEDTrace_gb_Krummer_Offset_Maker.Parent.PointToScreen(Point.Empty).X

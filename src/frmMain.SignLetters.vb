@@ -15,16 +15,16 @@ Partial Public Class frmMain
     Dim X As Integer
     Dim Y As Integer
 
-    Private Sub txt_X_Enter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_X.KeyPress
+    Private Sub txt_X_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_X.KeyPress
         CheckInputNumber(txt_X, e)
     End Sub
 
-    Private Sub txt_Y_Enter(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_Y.KeyPress
+    Private Sub txt_Y_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_Y.KeyPress
         CheckInputNumber(txt_Y, e)
     End Sub
 
-#Region "Mymove"
-    Private Sub pictureBox1_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Me.MouseDown
+#Region "Window drag"
+    Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Me.MouseDown
         ' Stores the cursor's offset from the form's top-left corner in screen coordinates. With
         ' the form at (100,200) and the cursor at (130,215), the offset is (30,15).
         Me.X = MousePosition.X - Location.X
@@ -35,7 +35,7 @@ Partial Public Class frmMain
     ''' Subtracting the stored offset keeps the grabbed point under the cursor. With an offset of
     ''' (30,15) and the cursor at (180,260), the form moves to (150,245).
     ''' </summary>
-    Private Sub pictureBox1_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Me.MouseMove
+    Private Sub frmMain_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Me.MouseMove
         If e.Button = MouseButtons.Left Then
             MousePoint = MousePosition
             MousePoint.X = MousePoint.X - X
@@ -155,7 +155,7 @@ Err_Routine:
         e.ItemWidth = ImageList1.ImageSize.Width
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Select Case CorelDRAW.ActiveDocument.Rulers.HUnits
                 Case cdrUnit.cdrMillimeter
@@ -353,7 +353,7 @@ Err_Routine:
         End If
     End Sub
 
-    Private Sub btnChargeOnStList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStandartStart.Click
+    Private Sub btnStandartStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStandartStart.Click
         pnlChargeOnStList.Visible = True
         pnlConnectToDataBase.Visible = False
         pnlPriceList.Visible = False
@@ -465,7 +465,7 @@ Err_Routine:
         End Try
     End Sub
 
-    Private Sub cmbCategoryColor_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbFirstLetter.SelectedValueChanged
+    Private Sub cmbFirstLetter_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbFirstLetter.SelectedValueChanged
         ' The colour follows the index of cmbFirstLetter, in the same order as its seven items.
         If cmbFirstLetter.SelectedIndex = 0 Then
             pnlCategory.BackColor = System.Drawing.Color.Red

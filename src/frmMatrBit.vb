@@ -372,9 +372,9 @@ L0:
                 Dim editW As Double
                 Dim r As Double
                 Dim editH As Double
-                Dim pixWident As Double
+                Dim pixWidth As Double
                 Dim pixHeight As Double
-                pixWident = clickPX
+                pixWidth = clickPX
                 pixHeight = clickPY
                 editH = cdr.ActiveDocument.ToUnits(CDbl(NumericUpDown2.Value), docUnit)
                 editW = cdr.ActiveDocument.ToUnits(CDbl(NumericUpDown1.Value), docUnit)
@@ -387,11 +387,11 @@ L0:
                 Dim aShape As CorelDRAW.Shape
                 Dim orImage As New Bitmap(PictureBox1.Image)
                 ' Column count is how many full pitches fit after the first copy. With selgw 100,
-                ' pixWident 5 and editW 5 this gives Fix(95 / 10) + 1 = 10 columns.
-                rol = CInt(Fix((selgw - pixWident) / (editW + pixWident))) + 1
+                ' pixWidth 5 and editW 5 this gives Fix(95 / 10) + 1 = 10 columns.
+                rol = CInt(Fix((selgw - pixWidth) / (editW + pixWidth))) + 1
                 Dim pix As Double
                 Dim aw As Double
-                aw = (editW + pixWident) * (rol - 1)
+                aw = (editW + pixWidth) * (rol - 1)
                 Dim bo As Double
                 ' The span between first and last copy, scaled to preview pixels. 180 must match
                 ' gridWidth from Load. With aw 90 and selgw 100, bo = 162 px.
@@ -420,10 +420,10 @@ L0:
                     s = bh / Math.Max(roll - 1, 1)
                 End If
                 If ComboBox1.SelectedIndex = 1 Then
-                    ' Chosen so that (pixHeight + editH) - a = (pixWident + editW) * √3/2. With a
+                    ' Chosen so that (pixHeight + editH) - a = (pixWidth + editW) * √3/2. With a
                     ' horizontal pitch of 10 mm, rows sit 8.66 mm apart and each odd row nests
                     ' into the gaps of the rows around it.
-                    a = (pixHeight + editH) - (pixWident + editW) * Math.Tan(pix) / 2
+                    a = (pixHeight + editH) - (pixWidth + editW) * Math.Tan(pix) / 2
                     roll = Fix((selgh - pixHeight) / ((pixHeight + editH) - a)) + 1
                     'Размер по вертикали
                     aH = ((pixHeight + editH) - a) * (roll - 1)
@@ -482,7 +482,7 @@ L0:
                                 ' Columns grow to the right from globLeft. Rows are placed
                                 ' downward from the top of the selection, because the document Y
                                 ' axis grows upward.
-                                aShape.SetPosition(globLeft + x1 + ((pixWident + editW) * j), globTop + selgh - y1 - ((pixHeight + editH) * i))
+                                aShape.SetPosition(globLeft + x1 + ((pixWidth + editW) * j), globTop + selgh - y1 - ((pixHeight + editH) * i))
                                 If dragging = False Then
                                     ' fill is True when the template has no fill, so for such
                                     ' shapes the outline takes the pixel colour.
@@ -525,7 +525,7 @@ L0:
                                 editP = 0
                                 u = 0
                             Else
-                                editP = (editW + pixWident) / 2
+                                editP = (editW + pixWidth) / 2
                                 ' The preview is shifted by the same half step as the document
                                 ' (editP), so an odd row samples the pixel under its shifted copy.
                                 u = r / 2
@@ -549,7 +549,7 @@ L0:
                                 aShape = outShape.Duplicate(0, 0)
                                 ' The vertical step (pixHeight + editH - a) is the hexagonal row
                                 ' spacing from above, and editP shifts odd rows by half a pitch.
-                                aShape.SetPosition(globLeft + editP + x1 + ((pixWident + editW) * j), globTop + selgh - y1 - ((pixHeight + editH - a) * i))
+                                aShape.SetPosition(globLeft + editP + x1 + ((pixWidth + editW) * j), globTop + selgh - y1 - ((pixHeight + editH - a) * i))
                                 If dragging = False Then
                                     If fill = False Then
                                         aShape.Fill.UniformColor.RGBAssign(col.R, col.G, col.B)
