@@ -347,7 +347,7 @@ Err_Routine:
         End If
     End Sub
 
-    Private Sub chkXFSAutoMaintain_click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkXFSAutoMaintain.Click
+    Private Sub chkXFSAutoMaintain_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkXFSAutoMaintain.Click
         If chkXFSAutoMaintain.Checked Then
             nmdSTpToXSize.Value = nmdEToXSize.Value
         End If
